@@ -42,7 +42,7 @@ Partial Public Class frmMain
 		' changes stay in memory until the next UpdateDatabase.
 		HideTests()
 
-		Dim frmLogon As New frmLogon
+		Dim frmLogon As New frmEnterPassword
 		If frmLogon.ShowDialog = DialogResult.OK Then
 
 			LoadDataViews()

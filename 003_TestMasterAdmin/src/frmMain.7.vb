@@ -1,6 +1,5 @@
 #If Not PocketPC Then
 Imports QuizQuestion
-Imports Interop
 Imports System.Data.OleDb
 Imports System.IO.File
 Imports PinkieControls.ProgressBarEx
@@ -12,31 +11,8 @@ Partial Class frmMain
   Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "
 
-  Friend WithEvents conTestMaster As System.Data.OleDb.OleDbConnection
-  Friend WithEvents conTMLocal As System.Data.OleDb.OleDbConnection
-  Friend WithEvents adpUnits As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents datLocal As TestMasterAdmin.datLocal
-  Friend WithEvents adpSettings As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents datTestMaster As TestMasterAdmin.datTestMaster
-  Friend WithEvents adpStudents As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpAnswerListItems As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpSubcategories As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpChooseFromList As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpCompletedTests As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpQuestionListItems As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpCategories As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpAnswers As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpMultipleChoice As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpFillInTheBlank As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpLists As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpChooseFromListQuestions As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpChooseFromListIncorrect As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpTests As System.Data.OleDb.OleDbDataAdapter
-  Friend WithEvents adpScriptures As System.Data.OleDb.OleDbDataAdapter
 #End Region
 #Region " Member variables "
-  Private cmdGetIdentity1 As OleDbCommand
-  Private cmdGetIdentity2 As OleDbCommand
 #End Region
 
   ''' <summary>

@@ -5,6 +5,8 @@ namespace WindowsApplication4
 {	
 	public partial class CustomColorCheckBox : CheckBox
     {
+        private Color checkColor;
+
         public CustomColorCheckBox()
         {
             // CheckColor copies ForeColor only here, so later ForeColor changes leave the check
@@ -68,6 +70,8 @@ namespace WindowsApplication4
 
 	public partial class CustomColorRadioButton : RadioButton
     {
+        private Color checkColor;
+
         public CustomColorRadioButton()
         {
             checkColor = this.ForeColor;

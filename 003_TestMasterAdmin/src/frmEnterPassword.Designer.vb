@@ -1,4 +1,4 @@
-Partial Class frmLogon
+Partial Class frmEnterPassword
   Inherits System.Windows.Forms.Form
 
   'Form overrides dispose to clean up the component list.
@@ -21,7 +21,7 @@ Partial Class frmLogon
   Friend WithEvents btnCancel As System.Windows.Forms.Button
   Friend WithEvents txtPassword As System.Windows.Forms.TextBox
   <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-    Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmLogon))
+    Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmEnterPassword))
     Me.btnCancel = New System.Windows.Forms.Button
     Me.btnOK = New System.Windows.Forms.Button
     Me.txtPassword = New System.Windows.Forms.TextBox
@@ -57,7 +57,7 @@ Partial Class frmLogon
     Me.txtPassword.TabIndex = 0
     Me.txtPassword.Text = ""
     '
-    'frmLogon
+    'frmEnterPassword
     '
     Me.AcceptButton = Me.btnOK
     Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
@@ -68,7 +68,7 @@ Partial Class frmLogon
     Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
     Me.MaximizeBox = False
     Me.MinimizeBox = False
-    Me.Name = "frmLogon"
+    Me.Name = "frmEnterPassword"
     Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
     Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
     Me.Text = "Enter Admin Password:"

@@ -1,4 +1,4 @@
-Public Class frmLogon
+Public Class frmEnterPassword
   Inherits System.Windows.Forms.Form
 
   Public Sub New()
