@@ -172,10 +172,10 @@ Public Class frmTestResults
         Select Case CInt(CurQuestionTable("QuestionType"))
 
             Case TestQuestion.TestQuestionType.FillInTheBlank, _
-            TestQuestion.TestQuestionType.MultipleChoiceGrid, _
-            TestQuestion.TestQuestionType.OpenEnded, _
-            TestQuestion.TestQuestionType.SelectIncorrect, _
-            TestQuestion.TestQuestionType.TrueFalse
+            TestQuestion.TestQuestionType.MultipleChoice, _
+            TestQuestion.TestQuestionType.Essay, _
+            TestQuestion.TestQuestionType.ChooseFromList, _
+            TestQuestion.TestQuestionType.TrueAndFalse
 
                 SetupLabels()
 
@@ -215,8 +215,8 @@ Public Class frmTestResults
                     .Add(StudentAnswer)
                 End With
 
-            Case TestQuestion.TestQuestionType.MultipleChoiceVertical, _
-            TestQuestion.TestQuestionType.SelectCorrect
+            Case TestQuestion.TestQuestionType.ListItems, _
+            TestQuestion.TestQuestionType.PutInOrder
 
                 SetupLabels()
 
@@ -256,12 +256,12 @@ Public Class frmTestResults
 
                 Select Case CInt(CurQuestionTable("QuestionType"))
 
-                    Case TestQuestion.TestQuestionType.MultipleChoiceVertical
+                    Case TestQuestion.TestQuestionType.ListItems
                         For Each drwListItem In dvwListItems
                             lviStudentAnswer.Items.Add(drwListItem("StudentAnswer").ToString)
                         Next
 
-                    Case TestQuestion.TestQuestionType.SelectCorrect
+                    Case TestQuestion.TestQuestionType.PutInOrder
                         ' The same items are re-sorted by StudentPosition, so the right side shows
                         ' the student's order against the correct ListItemPosition order on the
                         ' left.
@@ -277,7 +277,7 @@ Public Class frmTestResults
                     .Add(lviStudentAnswer)
                 End With
 
-            Case TestQuestion.TestQuestionType.SelectAll
+            Case TestQuestion.TestQuestionType.CheckOneOrMore
 
                 SetupLabels()
 

@@ -65,6 +65,7 @@ Partial Public Class frmMain
             GetCurrentData()
         Else  'Otherwise, exit.
             Me.Close()
+            Exit Sub
         End If
 
         LoadSettings()  'Set up private variables for menus.
@@ -383,8 +384,12 @@ Partial Public Class frmMain
                 CurStudentRow("AnswerTextColor") = .txtExAnswer.ForeColor.ToArgb
 
                 ' Settings are reloaded after saving so the colour variables pick up the new
-                ' values.
+                ' values. The save reloads the data set, so the student row and the menus' test
+                ' rows are found again, as TakeTest does.
+                Dim StudentID As Integer = CInt(CurStudentRow("StudentID"))
                 UpdateDatabase()
+                GetMenus()
+                CurStudentRow = tblStudents.Rows.Find(StudentID)
                 LoadSettings()
             End If
         End With
@@ -400,7 +405,10 @@ Partial Public Class frmMain
 
         If frmNewLogon.ShowDialog() = DialogResult.OK Then
             Me.Show()
+            Dim StudentID As Integer = CInt(CurStudentRow("StudentID"))
             LoadDataSet()
+            GetMenus()
+            CurStudentRow = tblStudents.Rows.Find(StudentID)
             LoadSettings()
             GetCurrentData()
         Else

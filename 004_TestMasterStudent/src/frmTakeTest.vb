@@ -412,6 +412,8 @@ Public Class frmTakeTest
             rdoChoice2.Show()
             rdoChoice3.Hide()
             rdoChoice4.Hide()
+            rdoChoice3.Checked = False
+            rdoChoice4.Checked = False
             rdoChoice1.Text = "True"
             rdoChoice2.Text = "False"
             'answer set up
