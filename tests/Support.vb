@@ -1,0 +1,102 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' What the program tests share: a fresh data folder made from the shipped schema, answers to the
+''' modal dialogs a job opens, and calls of the forms' private handlers.
+''' </summary>
+Public Module Support
+
+    ''' <summary>
+    ''' Makes a new folder holding Database.tmd and TMLocal.tmd created from the shipped .sql files
+    ''' and makes it the current directory, as the README's start does.
+    ''' </summary>
+    Public Function NewDataFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "tm-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        For Each name As String In {"Database", "TMLocal"}
+            Dim info As New ProcessStartInfo("sqlite3", Path.Combine(folder, name & ".tmd")) With {
+                .RedirectStandardInput = True, .UseShellExecute = False}
+            Using p As Process = Process.Start(info)
+                p.StandardInput.Write(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".sql")))
+                p.StandardInput.Close()
+                p.WaitForExit()
+            End Using
+        Next
+        Directory.SetCurrentDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>Runs one SQL statement on a database file of the current folder; returns the first value.</summary>
+    Public Function Query(ByVal file As String, ByVal sql As String) As Object
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)
+            con.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, con)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
+    Private WithEvents Clock As Timer
+    Private Waited As Integer
+
+    ''' <summary>
+    ''' Queues the answer to the next modal dialog whose type name is formType ("MessageBoxForm" for
+    ''' a message box): when it shows, action runs on it. A dialog that never comes, or one that is
+    ''' not answered, is cancelled after ten seconds so that no test waits on a person.
+    ''' </summary>
+    Public Sub Answer(ByVal formType As String, ByVal action As Action(Of Form))
+        Answers.Enqueue(New KeyValuePair(Of String, Action(Of Form))(formType, action))
+        If Clock Is Nothing Then Clock = New Timer With {.Interval = 50}
+        Clock.Start()
+    End Sub
+
+    ''' <summary>Queues closing the next dialog of that type with the given result.</summary>
+    Public Sub Answer(ByVal formType As String, ByVal result As DialogResult)
+        Answer(formType, Sub(f) f.DialogResult = result)
+    End Sub
+
+    ''' <summary>True when every queued answer was given.</summary>
+    Public Function Answered() As Boolean
+        Dim done As Boolean = Answers.Count = 0
+        Answers.Clear()
+        Return done
+    End Function
+
+    Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
+        Dim dialog As Form = Nothing
+        For Each f As Form In Application.OpenForms
+            If f.Visible AndAlso f.Modal Then dialog = f
+        Next
+        If Answers.Count = 0 Then
+            Clock.Stop()
+        ElseIf dialog IsNot Nothing AndAlso dialog.GetType().Name = Answers.Peek().Key Then
+            Waited = 0
+            Answers.Dequeue().Value.Invoke(dialog)
+        Else
+            Waited += 1
+            If Waited > 200 Then
+                Waited = 0
+                Answers.Clear()
+                If dialog IsNot Nothing Then dialog.DialogResult = DialogResult.Cancel
+            End If
+        End If
+    End Sub
+
+    ''' <summary>Calls a member of an object that the test can't name, e.g. a Private handler.</summary>
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Dim method As MethodInfo = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+        Try
+            Return method.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Calls a Private click handler (name) of a form with empty event arguments.</summary>
+    Public Sub Click(ByVal target As Object, ByVal name As String)
+        CallPrivate(target, name, target, EventArgs.Empty)
+    End Sub
+
+End Module
