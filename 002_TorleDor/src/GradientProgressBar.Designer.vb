@@ -1,0 +1,21 @@
+Partial Class GradientProgressBar
+    Inherits System.Windows.Forms.Panel
+
+    Private components As System.ComponentModel.IContainer
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Name = "GradientProgressBar"
+        Me.Size = New System.Drawing.Size(200, 24)
+    End Sub
+
+End Class
