@@ -33,6 +33,34 @@ Partial Public Class datTestMaster
         
         Private columnQuestionType As Global.System.Data.DataColumn
         
+        Friend Sub New()
+            MyBase.New("ChooseFromListQuestions")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property ChooseFromListIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChooseFromListID
+            End Get
+        End Property
+        
         Friend ReadOnly Property CorrectAnswerColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCorrectAnswer
@@ -397,6 +425,1045 @@ Partial Public Class datTestMaster
         End Sub
         
         Public ReadOnly Property Row() As ChooseFromListQuestionsRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event ChooseFromListRowChanged As ChooseFromListRowChangeEventHandler
+        
+        Public Event ChooseFromListRowChanging As ChooseFromListRowChangeEventHandler
+        
+        Public Event ChooseFromListRowDeleted As ChooseFromListRowChangeEventHandler
+        
+        Public Event ChooseFromListRowDeleting As ChooseFromListRowChangeEventHandler
+        
+        Private columnChooseFromListID As Global.System.Data.DataColumn
+        
+        Private columnTestID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("ChooseFromList")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property ChooseFromListIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChooseFromListID
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TestIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTestID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnChooseFromListID = Me.Columns("ChooseFromListID")
+            Me.columnTestID = Me.Columns("TestID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnChooseFromListID = New Global.System.Data.DataColumn("ChooseFromListID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnChooseFromListID)
+            Me.columnTestID = New Global.System.Data.DataColumn("TestID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnTestID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnChooseFromListID}, true))
+            Me.columnChooseFromListID.AutoIncrement = true
+            Me.columnChooseFromListID.AllowDBNull = false
+            Me.columnChooseFromListID.Unique = true
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ChooseFromListRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ChooseFromListRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ChooseFromListRowChanged(Me, New ChooseFromListRowChangeEvent(CType(e.Row, ChooseFromListRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ChooseFromListRowChanging(Me, New ChooseFromListRowChangeEvent(CType(e.Row, ChooseFromListRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ChooseFromListRowDeleted(Me, New ChooseFromListRowChangeEvent(CType(e.Row, ChooseFromListRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ChooseFromListRowDeleting(Me, New ChooseFromListRowChangeEvent(CType(e.Row, ChooseFromListRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As ChooseFromListRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As ChooseFromListRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As ChooseFromListRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListIncorrectDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event ChooseFromListIncorrectRowChanged As ChooseFromListIncorrectRowChangeEventHandler
+        
+        Public Event ChooseFromListIncorrectRowChanging As ChooseFromListIncorrectRowChangeEventHandler
+        
+        Public Event ChooseFromListIncorrectRowDeleted As ChooseFromListIncorrectRowChangeEventHandler
+        
+        Public Event ChooseFromListIncorrectRowDeleting As ChooseFromListIncorrectRowChangeEventHandler
+        
+        Private columnChooseFromListID As Global.System.Data.DataColumn
+        
+        Private columnIncorrect As Global.System.Data.DataColumn
+        
+        Private columnIncorrectID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("ChooseFromListIncorrect")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property ChooseFromListIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChooseFromListID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnChooseFromListID = Me.Columns("ChooseFromListID")
+            Me.columnIncorrect = Me.Columns("Incorrect")
+            Me.columnIncorrectID = Me.Columns("IncorrectID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnChooseFromListID = New Global.System.Data.DataColumn("ChooseFromListID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnChooseFromListID)
+            Me.columnIncorrect = New Global.System.Data.DataColumn("Incorrect", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnIncorrect)
+            Me.columnIncorrectID = New Global.System.Data.DataColumn("IncorrectID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnIncorrectID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnIncorrectID}, true))
+            Me.columnIncorrectID.AutoIncrement = true
+            Me.columnIncorrectID.AllowDBNull = false
+            Me.columnIncorrectID.Unique = true
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ChooseFromListIncorrectRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ChooseFromListIncorrectRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ChooseFromListIncorrectRowChanged(Me, New ChooseFromListIncorrectRowChangeEvent(CType(e.Row, ChooseFromListIncorrectRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ChooseFromListIncorrectRowChanging(Me, New ChooseFromListIncorrectRowChangeEvent(CType(e.Row, ChooseFromListIncorrectRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ChooseFromListIncorrectRowDeleted(Me, New ChooseFromListIncorrectRowChangeEvent(CType(e.Row, ChooseFromListIncorrectRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ChooseFromListIncorrectRowDeleting(Me, New ChooseFromListIncorrectRowChangeEvent(CType(e.Row, ChooseFromListIncorrectRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListIncorrectRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ChooseFromListIncorrectRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As ChooseFromListIncorrectRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As ChooseFromListIncorrectRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As ChooseFromListIncorrectRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class FillInTheBlankDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event FillInTheBlankRowChanged As FillInTheBlankRowChangeEventHandler
+        
+        Public Event FillInTheBlankRowChanging As FillInTheBlankRowChangeEventHandler
+        
+        Public Event FillInTheBlankRowDeleted As FillInTheBlankRowChangeEventHandler
+        
+        Public Event FillInTheBlankRowDeleting As FillInTheBlankRowChangeEventHandler
+        
+        Private columnCorrectAnswer As Global.System.Data.DataColumn
+        
+        Private columnPoints As Global.System.Data.DataColumn
+        
+        Private columnQuestion As Global.System.Data.DataColumn
+        
+        Private columnQuestionID As Global.System.Data.DataColumn
+        
+        Private columnQuestionNumber As Global.System.Data.DataColumn
+        
+        Private columnQuestionType As Global.System.Data.DataColumn
+        
+        Private columnTestID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("FillInTheBlank")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property TestIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTestID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnCorrectAnswer = Me.Columns("CorrectAnswer")
+            Me.columnPoints = Me.Columns("Points")
+            Me.columnQuestion = Me.Columns("Question")
+            Me.columnQuestionID = Me.Columns("QuestionID")
+            Me.columnQuestionNumber = Me.Columns("QuestionNumber")
+            Me.columnQuestionType = Me.Columns("QuestionType")
+            Me.columnTestID = Me.Columns("TestID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnCorrectAnswer = New Global.System.Data.DataColumn("CorrectAnswer", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnCorrectAnswer)
+            Me.columnPoints = New Global.System.Data.DataColumn("Points", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnPoints)
+            Me.columnQuestion = New Global.System.Data.DataColumn("Question", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestion)
+            Me.columnQuestionID = New Global.System.Data.DataColumn("QuestionID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionID)
+            Me.columnQuestionNumber = New Global.System.Data.DataColumn("QuestionNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionNumber)
+            Me.columnQuestionType = New Global.System.Data.DataColumn("QuestionType", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionType)
+            Me.columnTestID = New Global.System.Data.DataColumn("TestID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnTestID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnQuestionID}, true))
+            Me.columnQuestionID.AutoIncrement = true
+            Me.columnQuestionID.AllowDBNull = false
+            Me.columnQuestionID.Unique = true
+            ' A question row made by NewRow is read before these are set when a question changes
+            ' type, so they start at 0 as in ChooseFromListQuestions.
+            Me.columnPoints.DefaultValue = CType(0, Integer)
+            Me.columnQuestionNumber.DefaultValue = CType(0, Integer)
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New FillInTheBlankRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(FillInTheBlankRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent FillInTheBlankRowChanged(Me, New FillInTheBlankRowChangeEvent(CType(e.Row, FillInTheBlankRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent FillInTheBlankRowChanging(Me, New FillInTheBlankRowChangeEvent(CType(e.Row, FillInTheBlankRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent FillInTheBlankRowDeleted(Me, New FillInTheBlankRowChangeEvent(CType(e.Row, FillInTheBlankRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent FillInTheBlankRowDeleting(Me, New FillInTheBlankRowChangeEvent(CType(e.Row, FillInTheBlankRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class FillInTheBlankRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class FillInTheBlankRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As FillInTheBlankRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As FillInTheBlankRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As FillInTheBlankRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class MultipleChoiceDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event MultipleChoiceRowChanged As MultipleChoiceRowChangeEventHandler
+        
+        Public Event MultipleChoiceRowChanging As MultipleChoiceRowChangeEventHandler
+        
+        Public Event MultipleChoiceRowDeleted As MultipleChoiceRowChangeEventHandler
+        
+        Public Event MultipleChoiceRowDeleting As MultipleChoiceRowChangeEventHandler
+        
+        Private columnCorrectAnswer As Global.System.Data.DataColumn
+        
+        Private columnIncorrect1 As Global.System.Data.DataColumn
+        
+        Private columnIncorrect2 As Global.System.Data.DataColumn
+        
+        Private columnIncorrect3 As Global.System.Data.DataColumn
+        
+        Private columnPoints As Global.System.Data.DataColumn
+        
+        Private columnQuestion As Global.System.Data.DataColumn
+        
+        Private columnQuestionID As Global.System.Data.DataColumn
+        
+        Private columnQuestionNumber As Global.System.Data.DataColumn
+        
+        Private columnQuestionType As Global.System.Data.DataColumn
+        
+        Private columnTestID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("MultipleChoice")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property TestIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTestID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnCorrectAnswer = Me.Columns("CorrectAnswer")
+            Me.columnIncorrect1 = Me.Columns("Incorrect1")
+            Me.columnIncorrect2 = Me.Columns("Incorrect2")
+            Me.columnIncorrect3 = Me.Columns("Incorrect3")
+            Me.columnPoints = Me.Columns("Points")
+            Me.columnQuestion = Me.Columns("Question")
+            Me.columnQuestionID = Me.Columns("QuestionID")
+            Me.columnQuestionNumber = Me.Columns("QuestionNumber")
+            Me.columnQuestionType = Me.Columns("QuestionType")
+            Me.columnTestID = Me.Columns("TestID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnCorrectAnswer = New Global.System.Data.DataColumn("CorrectAnswer", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnCorrectAnswer)
+            Me.columnIncorrect1 = New Global.System.Data.DataColumn("Incorrect1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnIncorrect1)
+            Me.columnIncorrect2 = New Global.System.Data.DataColumn("Incorrect2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnIncorrect2)
+            Me.columnIncorrect3 = New Global.System.Data.DataColumn("Incorrect3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnIncorrect3)
+            Me.columnPoints = New Global.System.Data.DataColumn("Points", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnPoints)
+            Me.columnQuestion = New Global.System.Data.DataColumn("Question", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestion)
+            Me.columnQuestionID = New Global.System.Data.DataColumn("QuestionID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionID)
+            Me.columnQuestionNumber = New Global.System.Data.DataColumn("QuestionNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionNumber)
+            Me.columnQuestionType = New Global.System.Data.DataColumn("QuestionType", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionType)
+            Me.columnTestID = New Global.System.Data.DataColumn("TestID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnTestID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnQuestionID}, true))
+            Me.columnQuestionID.AutoIncrement = true
+            Me.columnQuestionID.AllowDBNull = false
+            Me.columnQuestionID.Unique = true
+            ' A question row made by NewRow is read before these are set when a question changes
+            ' type, so they start at 0 as in ChooseFromListQuestions.
+            Me.columnPoints.DefaultValue = CType(0, Integer)
+            Me.columnQuestionNumber.DefaultValue = CType(0, Integer)
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New MultipleChoiceRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(MultipleChoiceRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent MultipleChoiceRowChanged(Me, New MultipleChoiceRowChangeEvent(CType(e.Row, MultipleChoiceRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent MultipleChoiceRowChanging(Me, New MultipleChoiceRowChangeEvent(CType(e.Row, MultipleChoiceRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent MultipleChoiceRowDeleted(Me, New MultipleChoiceRowChangeEvent(CType(e.Row, MultipleChoiceRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent MultipleChoiceRowDeleting(Me, New MultipleChoiceRowChangeEvent(CType(e.Row, MultipleChoiceRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class MultipleChoiceRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class MultipleChoiceRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As MultipleChoiceRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As MultipleChoiceRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As MultipleChoiceRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ListsDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event ListsRowChanged As ListsRowChangeEventHandler
+        
+        Public Event ListsRowChanging As ListsRowChangeEventHandler
+        
+        Public Event ListsRowDeleted As ListsRowChangeEventHandler
+        
+        Public Event ListsRowDeleting As ListsRowChangeEventHandler
+        
+        Private columnPoints As Global.System.Data.DataColumn
+        
+        Private columnQuestion As Global.System.Data.DataColumn
+        
+        Private columnQuestionID As Global.System.Data.DataColumn
+        
+        Private columnQuestionNumber As Global.System.Data.DataColumn
+        
+        Private columnQuestionType As Global.System.Data.DataColumn
+        
+        Private columnTestID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("Lists")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property QuestionIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnQuestionID
+            End Get
+        End Property
+        
+        Friend ReadOnly Property TestIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTestID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnPoints = Me.Columns("Points")
+            Me.columnQuestion = Me.Columns("Question")
+            Me.columnQuestionID = Me.Columns("QuestionID")
+            Me.columnQuestionNumber = Me.Columns("QuestionNumber")
+            Me.columnQuestionType = Me.Columns("QuestionType")
+            Me.columnTestID = Me.Columns("TestID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnPoints = New Global.System.Data.DataColumn("Points", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnPoints)
+            Me.columnQuestion = New Global.System.Data.DataColumn("Question", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestion)
+            Me.columnQuestionID = New Global.System.Data.DataColumn("QuestionID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionID)
+            Me.columnQuestionNumber = New Global.System.Data.DataColumn("QuestionNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionNumber)
+            Me.columnQuestionType = New Global.System.Data.DataColumn("QuestionType", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQuestionType)
+            Me.columnTestID = New Global.System.Data.DataColumn("TestID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnTestID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnQuestionID}, true))
+            Me.columnQuestionID.AutoIncrement = true
+            Me.columnQuestionID.AllowDBNull = false
+            Me.columnQuestionID.Unique = true
+            ' A question row made by NewRow is read before these are set when a question changes
+            ' type, so they start at 0 as in ChooseFromListQuestions.
+            Me.columnPoints.DefaultValue = CType(0, Integer)
+            Me.columnQuestionNumber.DefaultValue = CType(0, Integer)
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ListsRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ListsRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ListsRowChanged(Me, New ListsRowChangeEvent(CType(e.Row, ListsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ListsRowChanging(Me, New ListsRowChangeEvent(CType(e.Row, ListsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ListsRowDeleted(Me, New ListsRowChangeEvent(CType(e.Row, ListsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ListsRowDeleting(Me, New ListsRowChangeEvent(CType(e.Row, ListsRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ListsRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ListsRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As ListsRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As ListsRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As ListsRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScripturesDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event ScripturesRowChanged As ScripturesRowChangeEventHandler
+        
+        Public Event ScripturesRowChanging As ScripturesRowChangeEventHandler
+        
+        Public Event ScripturesRowDeleted As ScripturesRowChangeEventHandler
+        
+        Public Event ScripturesRowDeleting As ScripturesRowChangeEventHandler
+        
+        Private columnPaceNumber As Global.System.Data.DataColumn
+        
+        Private columnPoints As Global.System.Data.DataColumn
+        
+        Private columnScriptureID As Global.System.Data.DataColumn
+        
+        Private columnSingleLetter As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("Scriptures")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property ScriptureIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnScriptureID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnPaceNumber = Me.Columns("PaceNumber")
+            Me.columnPoints = Me.Columns("Points")
+            Me.columnScriptureID = Me.Columns("ScriptureID")
+            Me.columnSingleLetter = Me.Columns("SingleLetter")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnPaceNumber = New Global.System.Data.DataColumn("PaceNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnPaceNumber)
+            Me.columnPoints = New Global.System.Data.DataColumn("Points", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnPoints)
+            Me.columnScriptureID = New Global.System.Data.DataColumn("ScriptureID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnScriptureID)
+            Me.columnSingleLetter = New Global.System.Data.DataColumn("SingleLetter", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnSingleLetter)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnScriptureID}, true))
+            Me.columnScriptureID.AutoIncrement = true
+            Me.columnScriptureID.AllowDBNull = false
+            Me.columnScriptureID.Unique = true
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ScripturesRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ScripturesRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ScripturesRowChanged(Me, New ScripturesRowChangeEvent(CType(e.Row, ScripturesRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ScripturesRowChanging(Me, New ScripturesRowChangeEvent(CType(e.Row, ScripturesRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ScripturesRowDeleted(Me, New ScripturesRowChangeEvent(CType(e.Row, ScripturesRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ScripturesRowDeleting(Me, New ScripturesRowChangeEvent(CType(e.Row, ScripturesRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScripturesRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScripturesRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As ScripturesRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As ScripturesRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As ScripturesRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScriptureControlsDataTable
+        Inherits Global.System.Data.DataTable
+        
+        Public Event ScriptureControlsRowChanged As ScriptureControlsRowChangeEventHandler
+        
+        Public Event ScriptureControlsRowChanging As ScriptureControlsRowChangeEventHandler
+        
+        Public Event ScriptureControlsRowDeleted As ScriptureControlsRowChangeEventHandler
+        
+        Public Event ScriptureControlsRowDeleting As ScriptureControlsRowChangeEventHandler
+        
+        Private columnControlHeight As Global.System.Data.DataColumn
+        
+        Private columnControlID As Global.System.Data.DataColumn
+        
+        Private columnControlLeft As Global.System.Data.DataColumn
+        
+        Private columnControlTabIndex As Global.System.Data.DataColumn
+        
+        Private columnControlText As Global.System.Data.DataColumn
+        
+        Private columnControlTextAlign As Global.System.Data.DataColumn
+        
+        Private columnControlTop As Global.System.Data.DataColumn
+        
+        Private columnControlType As Global.System.Data.DataColumn
+        
+        Private columnControlWidth As Global.System.Data.DataColumn
+        
+        Private columnScriptureID As Global.System.Data.DataColumn
+        
+        Friend Sub New()
+            MyBase.New("ScriptureControls")
+            Me.InitClass
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+        
+        Friend ReadOnly Property ScriptureIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnScriptureID
+            End Get
+        End Property
+        
+        Friend Sub InitVars
+            Me.columnControlHeight = Me.Columns("ControlHeight")
+            Me.columnControlID = Me.Columns("ControlID")
+            Me.columnControlLeft = Me.Columns("ControlLeft")
+            Me.columnControlTabIndex = Me.Columns("ControlTabIndex")
+            Me.columnControlText = Me.Columns("ControlText")
+            Me.columnControlTextAlign = Me.Columns("ControlTextAlign")
+            Me.columnControlTop = Me.Columns("ControlTop")
+            Me.columnControlType = Me.Columns("ControlType")
+            Me.columnControlWidth = Me.Columns("ControlWidth")
+            Me.columnScriptureID = Me.Columns("ScriptureID")
+        End Sub
+        
+        Private Sub InitClass
+            Me.columnControlHeight = New Global.System.Data.DataColumn("ControlHeight", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlHeight)
+            Me.columnControlID = New Global.System.Data.DataColumn("ControlID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlID)
+            Me.columnControlLeft = New Global.System.Data.DataColumn("ControlLeft", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlLeft)
+            Me.columnControlTabIndex = New Global.System.Data.DataColumn("ControlTabIndex", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlTabIndex)
+            Me.columnControlText = New Global.System.Data.DataColumn("ControlText", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlText)
+            Me.columnControlTextAlign = New Global.System.Data.DataColumn("ControlTextAlign", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlTextAlign)
+            Me.columnControlTop = New Global.System.Data.DataColumn("ControlTop", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlTop)
+            Me.columnControlType = New Global.System.Data.DataColumn("ControlType", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlType)
+            Me.columnControlWidth = New Global.System.Data.DataColumn("ControlWidth", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnControlWidth)
+            Me.columnScriptureID = New Global.System.Data.DataColumn("ScriptureID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnScriptureID)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnControlID}, true))
+            Me.columnControlID.AutoIncrement = true
+            Me.columnControlID.AllowDBNull = false
+            Me.columnControlID.Unique = true
+        End Sub
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ScriptureControlsRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ScriptureControlsRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ScriptureControlsRowChanged(Me, New ScriptureControlsRowChangeEvent(CType(e.Row, ScriptureControlsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ScriptureControlsRowChanging(Me, New ScriptureControlsRowChangeEvent(CType(e.Row, ScriptureControlsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ScriptureControlsRowDeleted(Me, New ScriptureControlsRowChangeEvent(CType(e.Row, ScriptureControlsRow), e.Action))
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ScriptureControlsRowDeleting(Me, New ScriptureControlsRowChangeEvent(CType(e.Row, ScriptureControlsRow), e.Action))
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScriptureControlsRow
+        Inherits Global.System.Data.DataRow
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+    
+    <Global.System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ScriptureControlsRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As ScriptureControlsRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As ScriptureControlsRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As ScriptureControlsRow
             Get
                 Return Me.eventRow
             End Get

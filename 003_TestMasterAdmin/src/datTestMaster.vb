@@ -8,6 +8,10 @@ Partial Public Class datTestMaster
         Inherits System.Data.DataTable
         Implements System.Collections.IEnumerable
 
+        Public Event TestsRowChanged As TestsRowChangeEventHandler
+        Public Event TestsRowChanging As TestsRowChangeEventHandler
+        Public Event TestsRowDeleted As TestsRowChangeEventHandler
+        Public Event TestsRowDeleting As TestsRowChangeEventHandler
         Private columnScripture As System.Data.DataColumn
 
         Private columnTestID As System.Data.DataColumn
@@ -17,6 +21,40 @@ Partial Public Class datTestMaster
         Private columnTestPosition As System.Data.DataColumn
 
         Private columnUnitID As System.Data.DataColumn
+
+        Friend Sub New()
+            MyBase.New("Tests")
+            Me.InitClass()
+        End Sub
+
+        Friend Sub New(ByVal table As System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+
+        Friend ReadOnly Property ScriptureColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnScripture
+            End Get
+        End Property
+
+        Friend ReadOnly Property TestIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnTestID
+            End Get
+        End Property
 
         Friend ReadOnly Property TestNameColumn() As System.Data.DataColumn
             Get
@@ -631,6 +669,259 @@ Partial Public Class datTestMaster
     End Class
 
     <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class CategoriesDataTable
+        Inherits System.Data.DataTable
+
+        Public Event CategoriesRowChanged As CategoriesRowChangeEventHandler
+        Public Event CategoriesRowChanging As CategoriesRowChangeEventHandler
+        Public Event CategoriesRowDeleted As CategoriesRowChangeEventHandler
+        Public Event CategoriesRowDeleting As CategoriesRowChangeEventHandler
+        Private columnCategoryID As System.Data.DataColumn
+
+        Private columnCategoryName As System.Data.DataColumn
+
+        Friend Sub New()
+            MyBase.New("Categories")
+            Me.InitClass()
+        End Sub
+
+        Friend Sub New(ByVal table As System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+
+        Friend ReadOnly Property CategoryIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnCategoryID
+            End Get
+        End Property
+
+        Friend Sub InitVars()
+            Me.columnCategoryID = Me.Columns("CategoryID")
+            Me.columnCategoryName = Me.Columns("CategoryName")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnCategoryID = New System.Data.DataColumn("CategoryID", GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnCategoryID)
+            Me.columnCategoryName = New System.Data.DataColumn("CategoryName", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnCategoryName)
+            Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnCategoryID}, True))
+            Me.columnCategoryID.AutoIncrement = True
+            Me.columnCategoryID.AllowDBNull = False
+            Me.columnCategoryID.Unique = True
+        End Sub
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As System.Data.DataRowBuilder) As System.Data.DataRow
+            Return New CategoriesRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As System.Type
+            Return GetType(CategoriesRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent CategoriesRowChanged(Me, New CategoriesRowChangeEvent(CType(e.Row, CategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent CategoriesRowChanging(Me, New CategoriesRowChangeEvent(CType(e.Row, CategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent CategoriesRowDeleted(Me, New CategoriesRowChangeEvent(CType(e.Row, CategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent CategoriesRowDeleting(Me, New CategoriesRowChangeEvent(CType(e.Row, CategoriesRow), e.Action))
+        End Sub
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class CategoriesRow
+        Inherits System.Data.DataRow
+
+        Friend Sub New(ByVal rb As System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class CategoriesRowChangeEvent
+        Inherits System.EventArgs
+
+        Private eventRow As CategoriesRow
+
+        Private eventAction As System.Data.DataRowAction
+
+        Public Sub New(ByVal row As CategoriesRow, ByVal action As System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As CategoriesRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class SubcategoriesDataTable
+        Inherits System.Data.DataTable
+
+        Public Event SubcategoriesRowChanged As SubcategoriesRowChangeEventHandler
+        Public Event SubcategoriesRowChanging As SubcategoriesRowChangeEventHandler
+        Public Event SubcategoriesRowDeleted As SubcategoriesRowChangeEventHandler
+        Public Event SubcategoriesRowDeleting As SubcategoriesRowChangeEventHandler
+        Private columnCategoryID As System.Data.DataColumn
+
+        Private columnSubcategoryID As System.Data.DataColumn
+
+        Private columnSubcategoryName As System.Data.DataColumn
+
+        Friend Sub New()
+            MyBase.New("Subcategories")
+            Me.InitClass()
+        End Sub
+
+        Friend Sub New(ByVal table As System.Data.DataTable)
+            ' Same copying rule as the UnitsDataTable constructor. No columns are built here.
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString <> table.DataSet.Locale.ToString Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+
+        Friend ReadOnly Property CategoryIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnCategoryID
+            End Get
+        End Property
+
+        Friend ReadOnly Property SubcategoryIDColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnSubcategoryID
+            End Get
+        End Property
+
+        Friend Sub InitVars()
+            Me.columnCategoryID = Me.Columns("CategoryID")
+            Me.columnSubcategoryID = Me.Columns("SubcategoryID")
+            Me.columnSubcategoryName = Me.Columns("SubcategoryName")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnCategoryID = New System.Data.DataColumn("CategoryID", GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnCategoryID)
+            Me.columnSubcategoryID = New System.Data.DataColumn("SubcategoryID", GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnSubcategoryID)
+            Me.columnSubcategoryName = New System.Data.DataColumn("SubcategoryName", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnSubcategoryName)
+            Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnSubcategoryID}, True))
+            Me.columnSubcategoryID.AutoIncrement = True
+            Me.columnSubcategoryID.AllowDBNull = False
+            Me.columnSubcategoryID.Unique = True
+        End Sub
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As System.Data.DataRowBuilder) As System.Data.DataRow
+            Return New SubcategoriesRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As System.Type
+            Return GetType(SubcategoriesRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent SubcategoriesRowChanged(Me, New SubcategoriesRowChangeEvent(CType(e.Row, SubcategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent SubcategoriesRowChanging(Me, New SubcategoriesRowChangeEvent(CType(e.Row, SubcategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent SubcategoriesRowDeleted(Me, New SubcategoriesRowChangeEvent(CType(e.Row, SubcategoriesRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent SubcategoriesRowDeleting(Me, New SubcategoriesRowChangeEvent(CType(e.Row, SubcategoriesRow), e.Action))
+        End Sub
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class SubcategoriesRow
+        Inherits System.Data.DataRow
+
+        Friend Sub New(ByVal rb As System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class SubcategoriesRowChangeEvent
+        Inherits System.EventArgs
+
+        Private eventRow As SubcategoriesRow
+
+        Private eventAction As System.Data.DataRowAction
+
+        Public Sub New(ByVal row As SubcategoriesRow, ByVal action As System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As SubcategoriesRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
     Partial Public Class ListItemsDataTable
         Inherits System.Data.DataTable
         Implements System.Collections.IEnumerable
@@ -793,6 +1084,42 @@ Partial Public Class datTestMaster
             Return GetType(ListItemsRow)
         End Function
 
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ListItemsRow
+        Inherits System.Data.DataRow
+
+        Friend Sub New(ByVal rb As System.Data.DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ListItemsRowChangeEvent
+        Inherits System.EventArgs
+
+        Private eventRow As ListItemsRow
+
+        Private eventAction As System.Data.DataRowAction
+
+        Public Sub New(ByVal row As ListItemsRow, ByVal action As System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As ListItemsRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
     End Class
 
 End Class
