@@ -184,11 +184,11 @@ Public Class frmCreateQuestions
                 ' Only the three list types add items; a list row of any other type loads with no
                 ' items.
                 Select Case CType(CurSetRow.Item("QuestionType"), TestQuestion.TestQuestionType)
-                    Case TestQuestion.TestQuestionType.PutInProperOrder
+                    Case TestQuestion.TestQuestionType.PutInOrder
                         CurList.AddItem(New PutInOrderItem(CurList, CurItemRow.Item("ListItemID"), CurItemRow.Item("ListItem").ToString, CurItemRow.Item("ListItemPosition")), True)
-                    Case TestQuestion.TestQuestionType.ListAnswer
+                    Case TestQuestion.TestQuestionType.ListItems
                         CurList.AddItem(New ListItem(CurList, CurItemRow.Item("ListItem").ToString, CurItemRow.Item("ListItemPosition")), True)
-                    Case TestQuestion.TestQuestionType.CheckOneOrMoreItems
+                    Case TestQuestion.TestQuestionType.CheckOneOrMore
                         CurList.AddItem(New CheckOneOrMoreItem(CurList, CurItemRow.Item("ListItem").ToString, CurItemRow.Item("ListItemPosition"), CurItemRow.Item("Checked")), True)
                 End Select
             Next
@@ -224,9 +224,9 @@ Public Class frmCreateQuestions
                 LoadTrueAndFalse(CurrentQuestion)
             Case TestQuestion.TestQuestionType.ChooseFromList
                 LoadChooseFromList(CurrentQuestion)
-            Case TestQuestion.TestQuestionType.PutInProperOrder, TestQuestion.TestQuestionType.ListAnswer
+            Case TestQuestion.TestQuestionType.PutInOrder, TestQuestion.TestQuestionType.ListItems
                 LoadListItems(CurrentQuestion)
-            Case TestQuestion.TestQuestionType.CheckOneOrMoreItems
+            Case TestQuestion.TestQuestionType.CheckOneOrMore
                 LoadCheckOneOrMore(CurrentQuestion)
         End Select
 
@@ -438,7 +438,7 @@ Public Class frmCreateQuestions
                         tblChooseFromListIncorrect.Rows.Add(CurIncorrectRow)
                     Next
 
-                Case TestQuestion.TestQuestionType.ListAnswer, TestQuestion.TestQuestionType.PutInProperOrder, TestQuestion.TestQuestionType.CheckOneOrMoreItems
+                Case TestQuestion.TestQuestionType.ListItems, TestQuestion.TestQuestionType.PutInOrder, TestQuestion.TestQuestionType.CheckOneOrMore
                     Dim CurList As ListQuestion
                     Dim CurItem As ListItem
                     CurList = CurQuestion
@@ -465,7 +465,7 @@ Public Class frmCreateQuestions
                         CurRow.Item("ListItem") = CurItem.GetListItem
                         CurRow.Item("ListItemPosition") = CurItem.GetListPosition
 
-                        If CurList.GetQuestionType = TestQuestionType.CheckOneOrMoreItems Then
+                        If CurList.GetQuestionType = TestQuestionType.CheckOneOrMore Then
                             Dim CurCheckOneOrMoreItem As CheckOneOrMoreItem = CurItem
                             CurRow.Item("Checked") = CurCheckOneOrMoreItem.IsCorrectChecked
                         End If
@@ -519,7 +519,7 @@ Public Class frmCreateQuestions
                 NewQuestionRow.Item("QuestionNumber") = Questions.Count + 1
                 NewQuestionRow.Item("Points") = DefaultPointValue
                 Questions.Add(New MultipleChoiceQuestion(NewQuestionRow, DefaultQuestionType))
-            Case TestQuestion.TestQuestionType.ListAnswer, TestQuestion.TestQuestionType.PutInProperOrder, TestQuestion.TestQuestionType.CheckOneOrMoreItems
+            Case TestQuestion.TestQuestionType.ListItems, TestQuestion.TestQuestionType.PutInOrder, TestQuestion.TestQuestionType.CheckOneOrMore
                 CurTable = tblLists
                 NewQuestionRow = CurTable.NewRow
                 NewQuestionRow.SetParentRow(CurTestRow)
@@ -680,7 +680,7 @@ Public Class frmCreateQuestions
                 CurQuestion = CType(CurrentQuestion, MultipleChoiceQuestion)
             Case TestQuestion.TestQuestionType.ChooseFromList
                 CurQuestion = CType(CurrentQuestion, ChooseFromListQuestion)
-            Case TestQuestion.TestQuestionType.ListAnswer, TestQuestion.TestQuestionType.PutInProperOrder, TestQuestion.TestQuestionType.CheckOneOrMoreItems
+            Case TestQuestion.TestQuestionType.ListItems, TestQuestion.TestQuestionType.PutInOrder, TestQuestion.TestQuestionType.CheckOneOrMore
                 CurQuestion = CType(CurrentQuestion, ListQuestion)
         End Select
 
@@ -710,23 +710,23 @@ Public Class frmCreateQuestions
                 tblChooseFromListQuestions.Rows.Add(NewRow)
                 NewQuestion = New ChooseFromListQuestion(NewRow, CType(ChooseSets.Item(cboChooseSet.SelectedIndex), ChooseFromListSet))
 
-            Case TestQuestionType.ListAnswer
+            Case TestQuestionType.ListItems
                 NewRow = tblLists.NewRow
                 NewRow.SetParentRow(CurTestRow)
                 tblLists.Rows.Add(NewRow)
-                NewQuestion = New ListQuestion(NewRow, TestQuestionType.ListAnswer)
+                NewQuestion = New ListQuestion(NewRow, TestQuestionType.ListItems)
 
-            Case TestQuestionType.PutInProperOrder
+            Case TestQuestionType.PutInOrder
                 NewRow = tblLists.NewRow
                 NewRow.SetParentRow(CurTestRow)
                 tblLists.Rows.Add(NewRow)
-                NewQuestion = New ListQuestion(NewRow, TestQuestionType.PutInProperOrder)
+                NewQuestion = New ListQuestion(NewRow, TestQuestionType.PutInOrder)
 
-            Case TestQuestionType.CheckOneOrMoreItems
+            Case TestQuestionType.CheckOneOrMore
                 NewRow = tblLists.NewRow
                 NewRow.SetParentRow(CurTestRow)
                 tblLists.Rows.Add(NewRow)
-                NewQuestion = New ListQuestion(NewRow, TestQuestionType.CheckOneOrMoreItems)
+                NewQuestion = New ListQuestion(NewRow, TestQuestionType.CheckOneOrMore)
 
         End Select
 
@@ -738,12 +738,12 @@ Public Class frmCreateQuestions
                 Dim NewItem As ListItem
 
                 Select Case NewQuestion.GetQuestionType
-                    Case TestQuestion.TestQuestionType.ListAnswer
-                        NewItem = New ListItem(NewQuestion, CurItem.GetListItem)
-                    Case TestQuestionType.PutInProperOrder
+                    Case TestQuestion.TestQuestionType.ListItems
+                        NewItem = New ListItem(NewQuestion, CurItem.GetListItem, CurItem.GetListPosition)
+                    Case TestQuestionType.PutInOrder
                         ' The carried item has no list item ID yet.
                         NewItem = New PutInOrderItem(NewQuestion, Nothing, CurItem.GetListItem, CurItem.GetListPosition)
-                    Case TestQuestion.TestQuestionType.CheckOneOrMoreItems
+                    Case TestQuestion.TestQuestionType.CheckOneOrMore
                         NewItem = New CheckOneOrMoreItem(NewQuestion, CurItem.GetListItem, CurItem.GetListPosition, False)
                 End Select
 

@@ -489,7 +489,7 @@ Public Class frmQuestionSetup
 
         drwTest("UnitID") = CType(drwUnit("UnitID"), Integer)
         LoadTests(CType(drwTest("TestID"), Integer))
-        For Each childRow In drwUnit.GetChildRows("UnitsTests")
+        For Each childRow In CurUnitRow.GetChildRows("UnitsTests")
             If CType(childRow("TestPosition"), Integer) > intOldPosition Then
                 childRow("TestPosition") = CType(childRow("TestPosition"), Integer) - 1
             End If
