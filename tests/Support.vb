@@ -57,6 +57,14 @@ Public Module Support
         Answer(formType, Sub(f) f.DialogResult = result)
     End Sub
 
+    ''' <summary>Queues typing text into a text box of the next dialog of that type, then clicking a button of it.</summary>
+    Public Sub Answer(ByVal formType As String, ByVal box As String, ByVal text As String, ByVal button As String)
+        Answer(formType, Sub(f)
+                             f.Controls.Find(box, True)(0).Text = text
+                             CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+                         End Sub)
+    End Sub
+
     ''' <summary>True when every queued answer was given.</summary>
     Public Function Answered() As Boolean
         Dim done As Boolean = Answers.Count = 0
@@ -73,7 +81,8 @@ Public Module Support
             Clock.Stop()
         ElseIf dialog IsNot Nothing AndAlso dialog.GetType().Name = Answers.Peek().Key Then
             Waited = 0
-            Answers.Dequeue().Value.Invoke(dialog)
+            ' Run after this tick returns, so that a dialog the answer opens gets answered too.
+            dialog.BeginInvoke(Answers.Dequeue().Value, dialog)
         Else
             Waited += 1
             If Waited > 200 Then
