@@ -27,11 +27,17 @@ Public Module Support
         Return folder
     End Function
 
-    ''' <summary>Runs one SQL statement on a database file of the current folder; returns the first value.</summary>
-    Public Function Query(ByVal file As String, ByVal sql As String) As Object
+    ''' <summary>
+    ''' Runs one SQL statement on a database file of the current folder, its ? placeholders taking
+    ''' the values in order; returns the first value.
+    ''' </summary>
+    Public Function Query(ByVal file As String, ByVal sql As String, ParamArray values() As Object) As Object
         Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)
             con.Open()
             Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, con)
+                For Each value As Object In values
+                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = value})
+                Next
                 Return cmd.ExecuteScalar()
             End Using
         End Using
@@ -81,6 +87,9 @@ Public Module Support
             Clock.Stop()
         ElseIf dialog IsNot Nothing AndAlso dialog.GetType().Name = Answers.Peek().Key Then
             Waited = 0
+            ' Kept from the finalizer: Mono's Form finalizer detaches the dialog from its owner,
+            ' which fails once the owner is gone and ends the whole run.
+            GC.SuppressFinalize(dialog)
             ' Run after this tick returns, so that a dialog the answer opens gets answered too.
             dialog.BeginInvoke(Answers.Dequeue().Value, dialog)
         Else
