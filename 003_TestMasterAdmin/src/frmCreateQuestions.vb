@@ -57,9 +57,12 @@ Public Class frmCreateQuestions
         SaveQuestion(CurrentQuestion)
 
         ' A single question with no text and no answer is the blank one created for an empty test.
-        ' It is dropped from the list so UpdateDataset does not write its content.
+        ' It is dropped from the list and its row deleted, so nothing of it is saved.
         If Questions.Count = 1 Then
-            If CType(Questions(0), TestQuestion).GetCorrectAnswer() = "" And CType(Questions(0), TestQuestion).GetQuestion = "" Then Questions.RemoveAt(0)
+            If CType(Questions(0), TestQuestion).GetCorrectAnswer() = "" And CType(Questions(0), TestQuestion).GetQuestion = "" Then
+                CType(Questions(0), TestQuestion).GetDatabaseRow.Delete()
+                Questions.RemoveAt(0)
+            End If
         End If
 
         UpdateDataset()

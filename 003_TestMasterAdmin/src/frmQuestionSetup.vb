@@ -177,8 +177,10 @@ Public Class frmQuestionSetup
         If cboCategories.SelectedIndex > -1 Then
             Dim frmCategory As New frmTestName("Enter new name for selected category:", CurCategoryRow("CategoryName").ToString)
             If frmCategory.ShowDialog = DialogResult.OK Then
+                ' The ID is read before the rename, which re-sorts the view under the selected index.
+                Dim intCategory As Integer = CType(CurCategoryRow("CategoryID"), Integer)
                 CurCategoryRow("CategoryName") = frmCategory.txtName.Text
-                LoadCategories(CType(CurCategoryRow("CategoryID"), Integer))
+                LoadCategories(intCategory)
             End If
         End If
     End Sub
@@ -232,8 +234,9 @@ Public Class frmQuestionSetup
         If lstSubcategories.SelectedIndex > -1 Then
             Dim frmSubcategory As New frmTestName("Enter new name for selected subcategory:", CurSubcategoryRow("SubcategoryName").ToString)
             If frmSubcategory.ShowDialog = DialogResult.OK Then
+                Dim intSubcategory As Integer = CType(CurSubcategoryRow("SubcategoryID"), Integer)
                 CurSubcategoryRow("SubcategoryName") = frmSubcategory.txtName.Text
-                LoadSubcategories(CType(CurSubcategoryRow("SubcategoryID"), Integer))
+                LoadSubcategories(intSubcategory)
             End If
         End If
     End Sub
@@ -281,8 +284,9 @@ Public Class frmQuestionSetup
         If lstUnits.SelectedIndex > -1 Then
             Dim frmUnit As New frmTestName("Rename unit:", CurUnitRow("UnitName").ToString)
             If frmUnit.ShowDialog = DialogResult.OK Then
+                Dim intUnit As Integer = CType(CurUnitRow("UnitID"), Integer)
                 CurUnitRow("UnitName") = frmUnit.txtName.Text
-                LoadUnits(CType(CurUnitRow("UnitID"), Integer))
+                LoadUnits(intUnit)
             End If
         End If
     End Sub
@@ -359,7 +363,12 @@ Public Class frmQuestionSetup
                     End If
                 End If
 
+                Dim intOldPosition As Integer = CType(CurTestRow("TestPosition"), Integer)
                 CurTestRow.Delete()
+                ' The tests below the deleted one move up, so positions stay 0..n-1.
+                For Each childRow As DataRow In CurUnitRow.GetChildRows("UnitsTests")
+                    If CType(childRow("TestPosition"), Integer) > intOldPosition Then childRow("TestPosition") = CType(childRow("TestPosition"), Integer) - 1
+                Next
                 LoadTests(intTest)
             End If
         End If
@@ -487,6 +496,8 @@ Public Class frmQuestionSetup
         Dim intOldPosition As Integer = CType(drwTest("TestPosition"), Integer)
         Dim childRow As DataRow
 
+        ' The test goes last in the unit it is sent to.
+        drwTest("TestPosition") = drwUnit.GetChildRows("UnitsTests").Length
         drwTest("UnitID") = CType(drwUnit("UnitID"), Integer)
         LoadTests(CType(drwTest("TestID"), Integer))
         For Each childRow In CurUnitRow.GetChildRows("UnitsTests")
