@@ -55,6 +55,11 @@ Partial Public Class frmMain
 
 		Else
 
+			' Without a logon the form closes without the exit menu, whose Cancel would keep it open.
+			' Its menu is let go first: Mono sets a form's menu again after Load and fails on a form
+			' closed during Load.
+			RemoveHandler Me.Closing, AddressOf frmMain_Closing
+			Me.Menu = Nothing
 			Me.Close()
 
 		End If
@@ -496,6 +501,9 @@ Partial Public Class frmMain
 		If frmSettings.ShowDialog = DialogResult.Yes Then
 			LoadDataSet()
 			LoadSettings()
+			' The lists show the other folder's students and tests, as after the logon.
+			LoadStudents()
+			cboStudents.SelectedIndex = 0
 		End If
 	End Sub
 
@@ -661,6 +669,8 @@ Partial Public Class frmMain
 
 			LoadDataSet()
 			LoadSettings()
+			LoadStudents()
+			cboStudents.SelectedIndex = 0
 
 			MessageBox.Show("The local database was restored successfully.", "TestMaster")
 
