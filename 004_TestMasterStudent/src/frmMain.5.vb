@@ -148,6 +148,9 @@ Partial Public Class frmMain
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Runs on every close, including the early close from Load when there are no students.
         CompactDatabase()
+        ' Mono sets the menu on the window after Load returns, which fails once Load has closed the
+        ' form; without the menu that early close ends the program cleanly.
+        Me.Menu = Nothing
     End Sub
 
     Private Sub BoldDates()
@@ -354,7 +357,8 @@ Partial Public Class frmMain
 #Region " Menus "
 
     Private Sub mnuHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        System.Diagnostics.Process.Start("TestMasterHelp.pps")
+        ' Mono starts a document only through the desktop's opener, named here.
+        System.Diagnostics.Process.Start("xdg-open", "TestMasterHelp.pps")
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -567,6 +567,7 @@ Partial Class frmTakeTest
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.pnlBounds, Me.stbTakeTest})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MinimumSize = New System.Drawing.Size(800, 586)
         Me.Name = "frmTakeTest"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide

@@ -136,7 +136,8 @@ Public Class frmTakeTest
     End Sub
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        System.Diagnostics.Process.Start("TestMasterHelp.pps")
+        ' Mono starts a document only through the desktop's opener, named here.
+        System.Diagnostics.Process.Start("xdg-open", "TestMasterHelp.pps")
     End Sub
 
 
