@@ -561,17 +561,11 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub HelpSaysSoWhenItsPageCannotBeOpened()
+    Public Sub HelpOpensTheCreatingTestsPage()
         Seed()
-        Dim caption As String = ""
-        EditQuestions(Sub(q)
-                          Answer("MessageBoxForm", Sub(f)
-                                                       caption = f.Text
-                                                       f.DialogResult = DialogResult.OK
-                                                   End Sub)
-                          Click(q, "btnHelp_Click")
-                      End Sub)
-        Assert.Equal("Error loading help files", caption)
+        Dim page As String = Nothing
+        EditQuestions(Sub(q) page = Opened(Sub() Click(q, "btnHelp_Click")))
+        Assert.Equal(IO.Path.Combine(IO.Directory.GetCurrentDirectory, "Help Files/Creating Tests.htm"), page)
     End Sub
 
 #End Region

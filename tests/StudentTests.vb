@@ -225,13 +225,6 @@ Public Class StudentTests
     Public Sub MenusListTestsWithQuestionsThenHelpAndAbout()
         Folder()
         File.WriteAllText("TestMasterHelp.pps", "")
-        ' A stand-in for the desktop's opener, which records what it was asked to open.
-        Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "tm-bin-" & Guid.NewGuid().ToString("N"))).FullName
-        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" > """ & bin & "/opened""" & vbLf)
-        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
-        Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
-
         Dim main As frmMain = Start()
         Dim menus As Menu.MenuItemCollection = main.mnuMain.MenuItems
         Assert.Equal({"Bible", "&Help"}, menus.Cast(Of MenuItem).Select(Function(m) m.Text))
@@ -239,14 +232,7 @@ Public Class StudentTests
         Assert.Equal({"Genesis"}, menus(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
         Assert.Equal({"Quiz"}, menus(0).MenuItems(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
 
-        menus(1).MenuItems(0).PerformClick()
-        Environment.SetEnvironmentVariable("PATH", path0)
-        Dim opened As String = Path.Combine(bin, "opened")
-        For i As Integer = 1 To 100
-            If File.Exists(opened) Then Exit For
-            Threading.Thread.Sleep(50)
-        Next
-        Assert.Equal(Path.GetFullPath("TestMasterHelp.pps"), File.ReadAllText(opened).Trim())
+        Assert.Equal(Path.GetFullPath("TestMasterHelp.pps"), Opened(Sub() menus(1).MenuItems(0).PerformClick()))
 
         Act(Of frmAbout)(Sub(f) CallPrivate(f, "lblClose_LinkClicked", f, Nothing))
         menus(1).MenuItems(1).PerformClick()

@@ -43,6 +43,29 @@ Public Module Support
         End Using
     End Function
 
+    ''' <summary>
+    ''' Runs action with a stand-in for the desktop's opener (xdg-open) first on the PATH; returns the
+    ''' full path or address it was asked to open.
+    ''' </summary>
+    Public Function Opened(ByVal action As Action) As String
+        Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "tm-bin-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim record As String = Path.Combine(bin, "opened")
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "case ""$1"" in /*|*:*) echo ""$1"";; *) echo ""$PWD/$1"";; esac > """ & record & ".new"" && mv """ & record & ".new"" """ & record & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path0)
+        End Try
+        For i As Integer = 1 To 100
+            If File.Exists(record) Then Return File.ReadAllText(record).Trim()
+            Threading.Thread.Sleep(50)
+        Next
+        Return Nothing
+    End Function
+
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private WithEvents Clock As Timer
     Private Waited As Integer

@@ -596,8 +596,8 @@ Public Class frmCreateQuestions
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
         Try
             ' The help file is looked up under the current working directory, not the program's
-            ' folder.
-            Process.Start(Directory.GetCurrentDirectory & "\Help Files\Creating Tests.htm")
+            ' folder, and opened by the desktop's opener, as Mono starts no document itself.
+            Process.Start("xdg-open", """" & Directory.GetCurrentDirectory & "/Help Files/Creating Tests.htm""")
         Catch ex As Exception
             MessageBox.Show("TestMaster encountered an error while attempting to open the help files.  Be sure all the help files have been copied to the directory where the TestMaster database is located.", "Error loading help files", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -562,7 +562,8 @@ Partial Public Class frmMain
 	Private Sub mnuCheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckForUpdates.Click
 
 		Try
-			System.Diagnostics.Process.Start("http://www.software.example/Software.html")
+			' Mono starts a document only through the desktop's opener, named here.
+			System.Diagnostics.Process.Start("xdg-open", "http://www.software.example/Software.html")
 		Catch ex As Exception
 			MsgBox(ex.ToString)
 		End Try
@@ -572,7 +573,7 @@ Partial Public Class frmMain
 	Private Sub mnuInstructionGuide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInstructionGuide.Click
 		Try
 
-			System.Diagnostics.Process.Start(Directory.GetCurrentDirectory & "\Help Files\Introduction.htm")
+			System.Diagnostics.Process.Start("xdg-open", """" & Directory.GetCurrentDirectory & "/Help Files/Introduction.htm""")
 
 		Catch
 			MessageBox.Show("TestMaster encountered an error while attempting to open the help files.  Be sure all the help files have been copied to the directory where the TestMaster database is located.", "Error loading help files", MessageBoxButtons.OK, MessageBoxIcon.Error)
