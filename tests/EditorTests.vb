@@ -466,7 +466,7 @@ Public Class EditorTests
                           Click(q, "btnRemoveListItem_Click")
                           Assert.Equal("c,b", Items(q.lstListItems))
                       End Sub,
-                      Sub() Assert.Equal("c:0:-,b:1:-", StoredItems()))
+                      Sub() Assert.Equal("c:0:0,b:1:0", StoredItems()))
     End Sub
 
     <Fact>
@@ -479,7 +479,7 @@ Public Class EditorTests
                           q.lstListItems.SelectedIndex = 0
                           Click(q, "btnListItemDown_Click")
                       End Sub,
-                      Sub() Assert.Equal("second:0:-,third:1:-,first:2:-", StoredItems()))
+                      Sub() Assert.Equal("second:0:0,third:1:0,first:2:0", StoredItems()))
     End Sub
 
     <Fact>
@@ -603,6 +603,40 @@ Public Class EditorTests
                  Assert.Equal("4:Q4:Item", Db("SELECT q.QuestionNumber || ':' || q.Question || ':' || i.ListItem FROM Lists q JOIN ListItems i ON i.QuestionID = q.QuestionID WHERE q.QuestionID > 0 AND i.ListItemID > 0 AND q.TestID = (" & test & ")"))
                  Assert.Equal("1,1,1,1,1,1,1,1,1,1", Db("SELECT (SELECT COUNT(*) FROM Categories) || ',' || (SELECT COUNT(*) FROM Subcategories) || ',' || (SELECT COUNT(*) FROM Units) || ',' || (SELECT COUNT(*) FROM Tests) || ',' || (SELECT COUNT(*) FROM FillInTheBlank) || ',' || (SELECT COUNT(*) FROM MultipleChoice) || ',' || (SELECT COUNT(*) FROM ChooseFromList) || ',' || (SELECT COUNT(*) FROM ChooseFromListIncorrect) || ',' || (SELECT COUNT(*) FROM Lists) || ',' || (SELECT COUNT(*) FROM ListItems)"))
              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11: list items saved without a Checked value are written as No, as Jet does, so a second
+    ''' edit can delete and update them: no error box, nothing doubled, and the test opens again.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedListQuestionsEditedAgainAreSavedAndOpenAgain()
+        Seed()
+        EditQuestions(Sub(q)
+                          q.txtQuestion.Text = "Q1"
+                          For Each type As TestQuestionType In {TestQuestionType.PutInOrder, TestQuestionType.ListItems}
+                              Click(q, "btnNewQuestion_Click")
+                              q.cboQuestionType.SelectedIndex = type
+                              q.txtQuestion.Text = "Q" & q.lvwQuestions.Items.Count
+                              For Each item As String In {"a", "b", "c"}
+                                  q.txtNewListItem.TextBoxText = item & q.lvwQuestions.Items.Count
+                                  Click(q, "btnAddListItem_Click")
+                              Next
+                          Next
+                      End Sub)
+        Dim said As List(Of String) = Unasked(
+            Sub() EditQuestions(Sub(q)
+                                    Confirmed(q, "btnDeleteQuestion_Click")
+                                    Pick(q, 1)
+                                    q.lstListItems.SelectedIndex = 0
+                                    Click(q, "btnRemoveListItem_Click")
+                                    Pick(q, 0)
+                                    q.cboQuestionType.SelectedIndex = TestQuestionType.CheckOneOrMore
+                                End Sub))
+        Assert.Empty(said)
+        Assert.Equal("0,1:Q2:7,2:Q3:6", Db("SELECT (SELECT COUNT(*) FROM FillInTheBlank) || ',' || group_concat(QuestionNumber || ':' || Question || ':' || QuestionType) FROM (SELECT * FROM Lists ORDER BY QuestionNumber)"))
+        Assert.Equal("5:a2:0:0,b2:1:0,c2:2:0,b3:0:0,c3:1:0", Db("SELECT (SELECT COUNT(*) FROM ListItems) || ':' || group_concat(ListItem || ':' || ListItemPosition || ':' || ifnull(Checked, '-')) FROM (SELECT i.* FROM ListItems i JOIN Lists q ON q.QuestionID = i.QuestionID ORDER BY q.QuestionNumber, i.ListItemPosition)"))
+        EditQuestions(Sub(q) Assert.Equal("1:Q2,2:Q3", Listed(q)))
     End Sub
 
 #End Region

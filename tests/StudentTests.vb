@@ -273,11 +273,54 @@ Public Class StudentTests
         Assert.Equal(1L, Query("TMLocal.tmd", "SELECT COUNT(*) FROM CompletedTests WHERE TestName = 'Genesis Quiz' AND TestScore = 100 AND ShowToStudent = 0 AND New = 1 AND StudentID = ? AND date(DateCompleted) = date('now', 'localtime')", ann))
         Assert.Equal("1:0:10.0:Paris;2:4:10.0:Let there be light;3:1:10.0:4;4:2:10.0:True;5:3:10.0:Apple;6:3:10.0:Banana;7:6:10.0:;8:5:10.0:;9:7:10.0:;10:8:10.0:beginning*God",
                      Query("TMLocal.tmd", "SELECT group_concat(QuestionNumber || ':' || QuestionType || ':' || PointsAwarded || ':' || ifnull(StudentAnswer, ''), ';') FROM (SELECT a.* FROM Answers a JOIN CompletedTests c ON c.CompletedTestID = a.CompletedTestID ORDER BY QuestionNumber)"))
-        Assert.Equal("Red:Red::;Green:Green::;One::0:;Two::1:;Three::2:;A:::1;B:::0;E:::1",
+        Assert.Equal("Red:Red::0;Green:Green::0;One::0:0;Two::1:0;Three::2:0;A:::1;B:::0;E:::1",
                      Query("TMLocal.tmd", "SELECT group_concat(ListItem || ':' || ifnull(l.StudentAnswer, '') || ':' || ifnull(StudentPosition, '') || ':' || ifnull(StudentChecked, ''), ';') FROM (SELECT l.* FROM ListItems l JOIN Answers a ON a.AnswerID = l.AnswerID ORDER BY QuestionNumber, ListItemPosition) l"))
         Assert.Equal(1, main.lvwTests.Items.Count)
         Assert.Equal(Color.Gray, main.lvwTests.Items(0).ForeColor)
         Finish(main)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 11: the list items of a stored test hold No, not Null, where the Student leaves a Yes/No
+    ''' value unset, so the Admin's Delete Test removes the test with its answers and items.
+    ''' </summary>
+    <Fact>
+    Public Sub StoredTestWithListItemsIsDeletedByTheAdmin()
+        NewDataFolder()
+        For Each sql As String In {
+            "INSERT INTO Categories (CategoryName) VALUES ('Bible')",
+            "INSERT INTO Subcategories (CategoryID, SubcategoryName) VALUES (1, 'Old Testament')",
+            "INSERT INTO Units (SubcategoryID, UnitName) VALUES (1, 'Genesis')",
+            "INSERT INTO Tests (Scripture, TestName, TestPosition, UnitID) VALUES (0, 'Quiz', 0, 1)",
+            "INSERT INTO Lists (Points, Question, QuestionNumber, QuestionType, TestID) VALUES (50, 'Count up', 1, 5, 1), (50, 'Name a colour', 2, 6, 1)",
+            "INSERT INTO ListItems (Checked, ListItem, ListItemPosition, QuestionID) VALUES (0, 'One', 0, 1), (0, 'Two', 1, 1), (0, 'Red', 0, 2)"}
+            Query("Database.tmd", sql)
+        Next
+        AddStudent("Ann", "Able", "ann")
+        Dim main As frmMain = Start()
+        Act(Of frmTakeTest)(Sub(t)
+                                Order(t, "One", "Two") : t.btnNext.PerformClick()
+                                t.pnlListItems.Controls(0).Text = "Red"
+                                t.btnGrade.PerformClick()
+                            End Sub)
+        Reply(DialogResult.Yes)
+        Quiz(main).PerformClick()
+        Finish(main)
+        Assert.Equal(3L, Query("TMLocal.tmd", "SELECT COUNT(*) FROM ListItems"))
+
+        Answer("frmEnterPassword", "txtPassword", "password", "btnOK")
+        Dim admin As New TestMasterAdmin.frmMain
+        admin.Show()
+        admin.cboView.SelectedIndex = 0
+        admin.lvwTests.Items(0).Selected = True
+        Reply(DialogResult.Yes)
+        admin.btnDeleteTest.PerformClick()
+        Assert.Empty(Unasked(Sub()
+                                 Answer("frmExitMenu", DialogResult.No)
+                                 admin.Close()
+                             End Sub))
+        Finish()
+        Assert.Equal("0,0,0", Query("TMLocal.tmd", "SELECT (SELECT COUNT(*) FROM CompletedTests) || ',' || (SELECT COUNT(*) FROM Answers) || ',' || (SELECT COUNT(*) FROM ListItems)"))
     End Sub
 
     <Fact>

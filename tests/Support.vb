@@ -69,6 +69,7 @@ Public Module Support
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private WithEvents Clock As Timer
     Private Waited As Integer
+    Private Answering As Form
 
     ''' <summary>
     ''' Queues the answer to the next modal dialog whose type name is formType ("MessageBoxForm" for
@@ -114,6 +115,7 @@ Public Module Support
             ' which fails once the owner is gone and ends the whole run.
             GC.SuppressFinalize(dialog)
             ' Run after this tick returns, so that a dialog the answer opens gets answered too.
+            Answering = dialog
             dialog.BeginInvoke(Answers.Dequeue().Value, dialog)
         Else
             Waited += 1
@@ -124,6 +126,26 @@ Public Module Support
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Runs action, closing each message box that shows with no answer queued for it; returns their texts.
+    ''' </summary>
+    Public Function Unasked(ByVal action As Action) As List(Of String)
+        Dim said As New List(Of String)
+        Using watch As New Timer With {.Interval = 50}
+            AddHandler watch.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                           If Answers.Count = 0 AndAlso f IsNot Answering AndAlso f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
+                                               said.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                               f.DialogResult = DialogResult.OK
+                                           End If
+                                       Next
+                                   End Sub
+            watch.Start()
+            action()
+        End Using
+        Return said
+    End Function
 
     ''' <summary>Calls a member of an object that the test can't name, e.g. a Private handler.</summary>
     Public Function CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object

@@ -1,6 +1,7 @@
 ' Stand-in for the Jet OLE DB provider's OleDbCommand. Each execution hands the statement to SQLite through
 ' Mono.Data.Sqlite on the connection's database: `?` placeholders are bound in order, a DBDate parameter binds
-' the date part only, and @@IDENTITY answers the key of the last insert on that connection
+' the date part only, a Null bound to a Yes/No (Boolean) value is stored and compared as No (Jet's Yes/No column
+' never holds Null), and @@IDENTITY answers the key of the last insert on that connection
 ' (last_insert_rowid()). A statement that fails throws.
 Namespace Global.System.Data.OleDb
 
@@ -38,6 +39,7 @@ Namespace Global.System.Data.OleDb
             For Each p As OleDbParameter In params
                 Dim value As Object = p.Value
                 If p.OleDbType = OleDbType.DBDate AndAlso TypeOf value Is Date Then value = CDate(value).Date
+                If p.OleDbType = OleDbType.Boolean AndAlso (value Is Nothing OrElse IsDBNull(value)) Then value = False
                 Dim sqliteParameter As New Mono.Data.Sqlite.SqliteParameter
                 sqliteParameter.Value = value
                 cmd.Parameters.Add(sqliteParameter)
