@@ -51,7 +51,7 @@ Public Class AdminTests
     ''' <summary>Answers the next message box with result, keeping its text in said.</summary>
     Private Shared Sub AnswerBox(ByVal said As List(Of String), ByVal result As DialogResult)
         Answer("MessageBoxForm", Sub(f)
-                                     said.Add(CStr(f.GetType().GetField("msgbox_text", Hidden).GetValue(f)))
+                                     said.Add(MessageText(f))
                                      f.DialogResult = result
                                  End Sub)
     End Sub

@@ -93,7 +93,7 @@ Public Class StudentTests
     ''' <summary>Queues the answer to the next message box, keeping its "caption: text".</summary>
     Private Sub Reply(ByVal result As DialogResult)
         Answer("MessageBoxForm", Sub(f)
-                                     Said.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                     Said.Add(f.Text & ": " & MessageText(f))
                                      f.DialogResult = result
                                  End Sub)
     End Sub

@@ -136,7 +136,7 @@ Public Module Support
             AddHandler watch.Tick, Sub()
                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                            If Answers.Count = 0 AndAlso f IsNot Answering AndAlso f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
-                                               said.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                               said.Add(MessageText(f))
                                                f.DialogResult = DialogResult.OK
                                            End If
                                        Next
@@ -145,6 +145,11 @@ Public Module Support
             action()
         End Using
         Return said
+    End Function
+
+    ''' <summary>The text a message box (Mono's MessageBoxForm) shows.</summary>
+    Public Function MessageText(ByVal box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
     End Function
 
     ''' <summary>Calls a member of an object that the test can't name, e.g. a Private handler.</summary>
