@@ -99,7 +99,8 @@ Public Class QuizQuestionTests
 
         items(1).RemoveFromList()
         Assert.Equal(2, q.NumListItems)
-        Assert.Equal({"one:0", "three:1"}, q.GetListItems.Values.Cast(Of ListItem).Select(Function(i) i.GetListItem & ":" & i.GetListPosition))
+        q.AddItem(New ListItem(q, "four"))
+        Assert.Equal({"one:0", "three:1", "four:2"}, q.GetListItems.Values.Cast(Of ListItem).Select(Function(i) i.GetListItem & ":" & i.GetListPosition))
         q.SetQuestionNumber(9)
         q.Update()
         Assert.Equal("9 6", Cells(row, "QuestionNumber", "QuestionType"))

@@ -71,9 +71,16 @@ Public Class ListQuestion
 
         listposition = item.GetListPosition
 
-        ' Keys keep their old values while positions shift down. Removing position 2 from 1,2,3
-        ' leaves keys 1,3 holding positions 1,2.
-        ListItems.RemoveAt(ListItems.IndexOfValue(item))
+        ' The keys after the removed one shift down with the positions, so a key that came from a
+        ' position stays that position, and the next default position is free.
+        Dim index As Integer = ListItems.IndexOfValue(item)
+        ListItems.RemoveAt(index)
+        For i As Integer = index To ListItems.Count - 1
+            item2 = ListItems.GetByIndex(i)
+            Dim key As Integer = ListItems.GetKey(i)
+            ListItems.RemoveAt(i)
+            ListItems.Add(key - 1, item2)
+        Next
 
 
         'RENUMBER ALL POSTIONS OF OBJECTS BELOW THIS ONE
