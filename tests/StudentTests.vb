@@ -231,6 +231,13 @@ Public Class StudentTests
         Assert.Equal("Old Testament", menus(0).MenuItems(0).Text)
         Assert.Equal({"Genesis"}, menus(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
         Assert.Equal({"Quiz"}, menus(0).MenuItems(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
+        ' Drawn, a popup item's caption starts at the left, past the image bar (the menu set left to
+        ' right as the form is; Mono's menu does not take it from the form).
+        main.mnuMain.RightToLeft = RightToLeft.No
+        Using picture As New Bitmap(300, 22), g As Graphics = Graphics.FromImage(picture)
+            CallPrivate(menus(0).MenuItems(0), "OnDrawItem", New DrawItemEventArgs(g, SystemInformation.MenuFont, New Rectangle(0, 0, 300, 22), 0, DrawItemState.None))
+            Assert.InRange(Enumerable.Range(24, 276).First(Function(x) Enumerable.Range(0, 22).Any(Function(y) picture.GetPixel(x, y).B < 128)), 30, 60)
+        End Using
 
         Assert.Equal(Path.GetFullPath("TestMasterHelp.pps"), Opened(Sub() menus(1).MenuItems(0).PerformClick()))
 

@@ -21,7 +21,7 @@ Public Class ExtendedMenuItem
         ' Ignore the warning, this function gets used in the property definition below
     End Function
 
-    <DllImport("user32.dll", EntryPoint:="GetSysColor", CallingConvention:=CallingConvention.Cdecl)> _
+    <DllImport("user32.dll", EntryPoint:="GetSysColor", CallingConvention:=CallingConvention.StdCall)> _
     Private Shared Function GetSysColor(ByVal index As Integer) As Integer
     End Function
 
@@ -139,6 +139,8 @@ Public Class ExtendedMenuItem
         End Get
         Set(ByVal Value As Image)
             m_Image = Value
+            ' The shadow of the old image is dropped, to be made again from the new one.
+            If Not IsNothing(m_ShadowImage) Then m_ShadowImage.Dispose() : m_ShadowImage = Nothing
         End Set
     End Property
 
@@ -148,6 +150,7 @@ Public Class ExtendedMenuItem
         End Get
         Set(ByVal Value As ImageList)
             m_Imagelist = Value
+            If Not IsNothing(m_ShadowImage) Then m_ShadowImage.Dispose() : m_ShadowImage = Nothing
         End Set
     End Property
 
@@ -160,6 +163,7 @@ Public Class ExtendedMenuItem
         End Get
         Set(ByVal Value As Integer)
             m_ImageIndex = Value
+            If Not IsNothing(m_ShadowImage) Then m_ShadowImage.Dispose() : m_ShadowImage = Nothing
         End Set
     End Property
 
@@ -271,6 +275,7 @@ Public Class ExtendedMenuItem
 
         ' strings with '&' set the width correctly, so never need to recompute
         rt = e.Graphics.MeasureString(str, m_Font, New SizeF, sf)
+        sf.Dispose()
         e.ItemWidth = CInt(rt.Width)
 
 
@@ -495,7 +500,7 @@ Public Class ExtendedMenuItem
         sf.LineAlignment = StringAlignment.Center
         ' Caption and shortcut go into the same rectangle with opposite alignments so they land at
         ' opposite ends. DirectionRightToLeft swaps which side Near and Far mean.
-        sf.Alignment = StringAlignment.Far
+        sf.Alignment = StringAlignment.Near
         If ShowHotKey Then
             sf.HotkeyPrefix = HotkeyPrefix.Show
         Else
@@ -513,7 +518,7 @@ Public Class ExtendedMenuItem
         If RTLMenu Then sf.FormatFlags = StringFormatFlags.DirectionRightToLeft
 
         If TypeOf Parent Is MainMenu Then
-            ' Main menu captions are centred. The shortcut pass below still switches to Near.
+            ' Main menu captions are centred. The shortcut pass below still switches to Far.
             sf.Alignment = StringAlignment.Center
         End If
 
@@ -521,14 +526,14 @@ Public Class ExtendedMenuItem
 
             g.DrawString(Me.Text, m_Font, brush, m_TextRect, sf)
 
-            sf.Alignment = StringAlignment.Near
+            sf.Alignment = StringAlignment.Far
             g.DrawString(shortcut_text, m_Font, brush, m_TextRect, sf)
         Else
 
             ' Disabled items draw embossed text in the gradient end colour.
             ControlPaint.DrawStringDisabled(g, Me.Text, m_Font, m_ItemColors.GradientEndColor, _
                  m_TextRect, sf)
-            sf.Alignment = StringAlignment.Near
+            sf.Alignment = StringAlignment.Far
             ControlPaint.DrawStringDisabled(g, shortcut_text, m_Font, m_ItemColors.GradientEndColor, _
                  m_TextRect, sf)
 
@@ -554,7 +559,9 @@ Public Class ExtendedMenuItem
             ' Create shadow image if it is not there yet
             If m_ShadowImage Is Nothing Then
                 ' Cache the image, it is transparent
-                m_ShadowImage = New Bitmap(CreateShadowImage(Image))
+                Using NewShadow As Bitmap = CreateShadowImage(Image)
+                    m_ShadowImage = New Bitmap(NewShadow)
+                End Using
             End If
 
             ' Draw the dropshadow offset by one pixel in both directions
