@@ -422,7 +422,7 @@ Public Class StudentTests
     <Fact>
     Public Sub CalendarBoldsTestDaysListsScoresAndViewsReleasedResults()
         Dim ann As Integer = Folder()
-        Dim earlier As Date = Today.AddDays(-10)
+        Dim earlier As New Date(2024, 3, 21)
         Dim released As Integer = Completed(ann, Today, "Genesis Quiz", 87.5, True)
         Completed(ann, Today, "Genesis Draft", 50, False)
         Completed(ann, earlier, "Exodus Quiz", 70, True)
@@ -448,7 +448,14 @@ Public Class StudentTests
         main.btnViewResults.PerformClick()
         Check()
         Assert.Equal("87.50%", score)
-        main.calTests.SelectionStart = earlier
+        ' Picked on a machine whose dates read day first (21/03/2024).
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            main.calTests.SelectionStart = earlier
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal({"Exodus Quiz 70.00%"}, main.lvwTests.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(2).Text))
         Finish(main)
     End Sub

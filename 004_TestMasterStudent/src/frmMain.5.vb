@@ -174,8 +174,8 @@ Partial Public Class frmMain
         lvwTests.Items.Clear()
 
         ' A match needs DateCompleted to hold the date with no time of day, since SelectionStart
-        ' is a bare date.
-        dvwTests.RowFilter = strStudentFilter & " AND DateCompleted = #" & calTests.SelectionStart & "#"
+        ' is a bare date. The filter reads the date in the invariant month/day order.
+        dvwTests.RowFilter = strStudentFilter & " AND DateCompleted = #" & calTests.SelectionStart.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "#"
 
         Dim curRow As DataRowView
         Dim curItem As ListViewItem
