@@ -509,6 +509,32 @@ Public Class StudentTests
         Finish(main)
     End Sub
 
+    ''' <summary>
+    ''' Issue 20: a save the database refuses (a trigger stands in for a locked file) keeps the change
+    ''' in memory, and the next save stores it.
+    ''' </summary>
+    <Fact>
+    Public Sub SettingsRefusedByTheDatabaseAreSavedNextTime()
+        Dim ann As Integer = Folder()
+        Query("TMLocal.tmd", "CREATE TRIGGER Refuse BEFORE UPDATE ON Students BEGIN SELECT RAISE(ABORT, 'database is locked'); END")
+        Dim main As frmMain = Start()
+        Act(Of frmSettings)(Sub(s)
+                                s.txtPassword1.Text = "secret" : s.txtPassword2.Text = "secret"
+                                s.btnOK.PerformClick()
+                            End Sub)
+        Reply(DialogResult.OK)
+        main.btnSettings.PerformClick()
+        Check()
+        Assert.Contains("database is locked", Said.Single())
+        Assert.Equal("secret", CurStudentRow("StudentPassword"))
+        Query("TMLocal.tmd", "DROP TRIGGER Refuse")
+        Act(Of frmSettings)(Sub(s) s.btnOK.PerformClick())
+        main.btnSettings.PerformClick()
+        Check()
+        Assert.Equal("secret", Query("TMLocal.tmd", "SELECT StudentPassword FROM Students WHERE StudentID = ?", ann))
+        Finish(main)
+    End Sub
+
     <Fact>
     Public Sub LogOffThenLogOnAsAnotherStudent()
         Dim ann As Integer = Folder()

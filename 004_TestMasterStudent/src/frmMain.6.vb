@@ -105,6 +105,8 @@ Partial Public Class frmMain
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                ' No reload over a failed save: the unsaved rows stay for the next save.
+                Exit Sub
             Finally
                 conTMLocal.Close()
             End Try
