@@ -10,8 +10,9 @@ Module Compact
     Sub CompactDatabase()
         Dim JRO As New JRO.JetEngine
         Try
-            ' JRO will not compact into an existing file, so a leftover temporary copy makes this
-            ' step fail.
+            ' JRO will not compact into an existing file, so a temporary copy left by an earlier run
+            ' is deleted first.
+            File.Delete("Database2.tmd")
             JRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Database.tmd;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Database2.tmd;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;Jet OLEDB:Engine Type=5")
             File.Copy("Database2.tmd", "Database.tmd", True)
             File.Delete("Database2.tmd")
@@ -24,6 +25,7 @@ Module Compact
         ' This is a separate Try, so a failure on the main database still lets the local one be
         ' compacted.
         Try
+            File.Delete("TMLocal2.tmd")
             JRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=TMLocal.tmd;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=TMLocal2.tmd;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;Jet OLEDB:Engine Type=5")
             File.Copy("TMLocal2.tmd", "TMLocal.tmd", True)
             File.Delete("TMLocal2.tmd")

@@ -349,6 +349,7 @@ Public Class frmTakeTest
             'set up the answer box
             txtFibAnswer.Multiline = False
             Dim TextSize As SizeF = gr.MeasureString(.GetCorrectAnswer, txtFibAnswer.Font)
+            gr.Dispose()
             With txtFibAnswer
                 ' The box is sized from the correct answer plus 15 percent, capped at 676. An
                 ' answer that measures 200 px gives a box 230 px wide.
@@ -459,6 +460,7 @@ Public Class frmTakeTest
                     MaxColumnWidth = CType(CheckSize.Width, Integer)
                 End If
             Next
+            gr.Dispose()
             With lstChoose
                 .ColumnWidth = MaxColumnWidth + 20
                 'count how many columns there can be
@@ -510,7 +512,13 @@ Public Class frmTakeTest
         Dim gr As System.Drawing.Graphics = Me.CreateGraphics
         tabTest.SelectedTab = tabListItems
         lblListItemsQuestion.Text = CurQuestion.GetQuestion
+        ' The boxes of the last list question are released, not only removed.
+        Dim OldBoxes(pnlListItems.Controls.Count - 1) As Control
+        pnlListItems.Controls.CopyTo(OldBoxes, 0)
         pnlListItems.Controls.Clear()
+        For Each OldBox As Control In OldBoxes
+            OldBox.Dispose()
+        Next
         Dim ListItems As SortedList = CurQuestion.GetListItems
         '1. find the longest list item!
         Dim TextBoxSize As SizeF
@@ -524,6 +532,7 @@ Public Class frmTakeTest
                 MaxTextBoxWidth = CType(TextBoxSize.Width, Integer)
             End If
         Next
+        gr.Dispose()
         MaxTextBoxWidth = MaxTextBoxWidth + 20
         If MaxTextBoxWidth > 676 Then MaxTextBoxWidth = 676
         'create as many boxes as you need
@@ -587,7 +596,15 @@ Public Class frmTakeTest
         Dim i As Integer
         With CurQuestion
             tabTest.SelectedTab = tabScripture
+            ' The labels and boxes of the last visit are released, with the fonts made for them.
+            Dim OldControls(pnlBlanks.Controls.Count - 1) As Control
+            pnlBlanks.Controls.CopyTo(OldControls, 0)
             pnlBlanks.Controls.Clear()
+            For Each OldControl As Control In OldControls
+                Dim OldFont As Font = OldControl.Font
+                OldControl.Dispose()
+                OldFont.Dispose()
+            Next
             'label loop
             For i = 0 To .GetNumLabels - 1
                 Dim ScriptureLabel As ScriptureQuestion.ScriptureControl = .GetLabel(i)
