@@ -231,6 +231,13 @@ Public Class StudentTests
         Assert.Equal("Old Testament", menus(0).MenuItems(0).Text)
         Assert.Equal({"Genesis"}, menus(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
         Assert.Equal({"Quiz"}, menus(0).MenuItems(0).MenuItems(0).MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text))
+        ' Drawn, a popup item's caption starts at the left, past the image bar (the menu set left to
+        ' right as the form is; Mono's menu does not take it from the form).
+        main.mnuMain.RightToLeft = RightToLeft.No
+        Using picture As New Bitmap(300, 22), g As Graphics = Graphics.FromImage(picture)
+            CallPrivate(menus(0).MenuItems(0), "OnDrawItem", New DrawItemEventArgs(g, SystemInformation.MenuFont, New Rectangle(0, 0, 300, 22), 0, DrawItemState.None))
+            Assert.InRange(Enumerable.Range(24, 276).First(Function(x) Enumerable.Range(0, 22).Any(Function(y) picture.GetPixel(x, y).B < 128)), 30, 60)
+        End Using
 
         Assert.Equal(Path.GetFullPath("TestMasterHelp.pps"), Opened(Sub() menus(1).MenuItems(0).PerformClick()))
 
@@ -415,7 +422,7 @@ Public Class StudentTests
     <Fact>
     Public Sub CalendarBoldsTestDaysListsScoresAndViewsReleasedResults()
         Dim ann As Integer = Folder()
-        Dim earlier As Date = Today.AddDays(-10)
+        Dim earlier As New Date(2024, 3, 21)
         Dim released As Integer = Completed(ann, Today, "Genesis Quiz", 87.5, True)
         Completed(ann, Today, "Genesis Draft", 50, False)
         Completed(ann, earlier, "Exodus Quiz", 70, True)
@@ -441,7 +448,14 @@ Public Class StudentTests
         main.btnViewResults.PerformClick()
         Check()
         Assert.Equal("87.50%", score)
-        main.calTests.SelectionStart = earlier
+        ' Picked on a machine whose dates read day first (21/03/2024).
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            main.calTests.SelectionStart = earlier
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal({"Exodus Quiz 70.00%"}, main.lvwTests.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(2).Text))
         Finish(main)
     End Sub
@@ -492,6 +506,32 @@ Public Class StudentTests
         Quiz(main).PerformClick()
         Check()
         Assert.Equal(picks.Select(Function(c) c.ToArgb), seen)
+        Finish(main)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 20: a save the database refuses (a trigger stands in for a locked file) keeps the change
+    ''' in memory, and the next save stores it.
+    ''' </summary>
+    <Fact>
+    Public Sub SettingsRefusedByTheDatabaseAreSavedNextTime()
+        Dim ann As Integer = Folder()
+        Query("TMLocal.tmd", "CREATE TRIGGER Refuse BEFORE UPDATE ON Students BEGIN SELECT RAISE(ABORT, 'database is locked'); END")
+        Dim main As frmMain = Start()
+        Act(Of frmSettings)(Sub(s)
+                                s.txtPassword1.Text = "secret" : s.txtPassword2.Text = "secret"
+                                s.btnOK.PerformClick()
+                            End Sub)
+        Reply(DialogResult.OK)
+        main.btnSettings.PerformClick()
+        Check()
+        Assert.Contains("database is locked", Said.Single())
+        Assert.Equal("secret", CurStudentRow("StudentPassword"))
+        Query("TMLocal.tmd", "DROP TRIGGER Refuse")
+        Act(Of frmSettings)(Sub(s) s.btnOK.PerformClick())
+        main.btnSettings.PerformClick()
+        Check()
+        Assert.Equal("secret", Query("TMLocal.tmd", "SELECT StudentPassword FROM Students WHERE StudentID = ?", ann))
         Finish(main)
     End Sub
 
