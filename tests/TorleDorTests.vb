@@ -123,6 +123,9 @@ Public Class TorleDorTests
         box.SelectionStart = 0
         Assert.Equal("7", Accepted(box, "7"))
         box.Text = "1"
+        box.SelectionStart = 1
+        Assert.Equal("", Accepted(box, "-"))
+        box.SelectionStart = 0
         Assert.Equal("-", Accepted(box, "-"))
         box.AcceptsDecimal = False
         Assert.Equal("", Accepted(box, "."))
@@ -130,7 +133,7 @@ Public Class TorleDorTests
         box.DataFormat = "0.00"
         box.Text = "-3.5"
         Raise(box, "OnLeave", EventArgs.Empty)
-        Assert.Equal("3.50", box.Text)
+        Assert.Equal("-3.50", box.Text)
         box.Text = "x"
         Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("x", box.Text)

@@ -112,9 +112,9 @@ Public Class NumericTextBox
             Case 48 To 57
                 'Numbers are always allowed
                 If Me.SelectionStart > Me.Text.IndexOf(".") AndAlso MaxDecimalPlacesReached() Then e.Handled = True Else e.Handled = False
-            ' The minus sign is accepted at any caret position, not only the first.
+            ' The minus sign is accepted only at the first position, and only once.
             Case 45 'Check for minus sign by itself
-                If _AcceptsHyphen AndAlso Not MaxDecimalPlacesReached() Then e.Handled = False Else e.Handled = True
+                If _AcceptsHyphen AndAlso Me.SelectionStart = 0 AndAlso Me.Text.IndexOf("-", Me.SelectionLength) = -1 AndAlso Not MaxDecimalPlacesReached() Then e.Handled = False Else e.Handled = True
             Case 8, 13   'Backspace or Enter is allowed
                 e.Handled = False
             Case 46 'Check for decimal point
@@ -137,14 +137,14 @@ Public Class NumericTextBox
     End Sub
 
     ''' <summary>
-    ''' The minus sign is removed before formatting, so "-12.5" is shown as a formatted 12.5. Text
-    ''' that fails to parse is left as typed.
+    ''' The sign is kept, so "-12.5" is shown as a formatted -12.5. Text that fails to parse is left
+    ''' as typed.
     ''' </summary>
     Protected Overrides Sub OnLeave(ByVal e As System.EventArgs)
 
         If (_DataFormat <> "") And (Me.Text <> "") And (Me.Text <> "") Then
             Try
-                Me.Text = Format(CDbl(Me.Text.Replace("-", "")), _DataFormat)
+                Me.Text = Format(CDbl(Me.Text), _DataFormat)
             Catch
             End Try
         End If
