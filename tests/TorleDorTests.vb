@@ -57,6 +57,7 @@ Public Class TorleDorTests
         Dim picker As New DateTimePicker With {.MinDate = #1/1/2020#, .MaxDate = #1/3/2020#, .Value = #1/1/2020#}
         Dim nav As New NavigationButton
         Using f As Form = Hosted(combo, view, picker, nav)
+            Go(nav, NavigationButton.Navigate.NextItem)
             nav.BoundedControl = combo
             Go(nav, NavigationButton.Navigate.PreviousItem)
             Assert.Equal(1, combo.SelectedIndex)
@@ -76,6 +77,12 @@ Public Class TorleDorTests
             Go(nav, NavigationButton.Navigate.NextItem)
             Go(nav, NavigationButton.Navigate.NextItem)
             Assert.Equal(#1/2/2020#, picker.Value)
+            picker.Value = #1/2/2020 12:00:00 PM#
+            Go(nav, NavigationButton.Navigate.NextItem)
+            Assert.Equal(#1/1/2020#, picker.Value)
+            picker.Value = #1/1/2020 12:00:00 PM#
+            Go(nav, NavigationButton.Navigate.PreviousItem)
+            Assert.Equal(#1/3/2020#, picker.Value)
         End Using
     End Sub
 

@@ -49,7 +49,8 @@ Public Class NavigationButton
 
     ''' <summary>
     ''' Only these four exact types are accepted, because GetType Is ignores subclasses. A rejected
-    ''' control shows a message and leaves the previous binding and type unchanged.
+    ''' control shows a message and leaves the previous binding and type unchanged; Nothing clears
+    ''' the binding, and the button then does nothing.
     ''' </summary>
     <System.ComponentModel.CategoryAttribute("Behavior")> _
     Public Property BoundedControl() As Windows.Forms.Control
@@ -58,7 +59,9 @@ Public Class NavigationButton
         End Get
         Set(ByVal Value As Windows.Forms.Control)
             'if the type == desired control type then
-            If Value.GetType Is GetType(System.Windows.Forms.ListBox) Then
+            If Value Is Nothing Then
+                p_Control = Nothing
+            ElseIf Value.GetType Is GetType(System.Windows.Forms.ListBox) Then
                 CurControlType = ControlType.ListBox
                 p_Control = Value
             ElseIf Value.GetType Is GetType(System.Windows.Forms.ComboBox) Then
@@ -81,6 +84,7 @@ Public Class NavigationButton
     Private p_Control As System.Windows.Forms.Control
    
     Private Sub NavigationButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
+        If p_Control Is Nothing Then Exit Sub
         Select Case p_Navigation
             Case Navigate.FirstItem : GoFirst()
             Case Navigate.LastItem : GoLast()
@@ -180,27 +184,27 @@ Public Class NavigationButton
                 If LB.Items.Count Then
                     'It is possible to have more than on item selected
                     'However, we will assume that we will only do the first one
-                    If LB.SelectedItems.Count = 1 Then
-                        SelIndex = LB.SelectedItems.Item(0).Index
-                        ' The current item is deselected before the neighbour is selected, so
-                        ' exactly one item stays selected.
-                        LB.SelectedItems.Item(0).Selected = False
-                        If SelIndex = LB.Items.Count - 1 Then
-                            lbi = LB.Items(0)
-                            lbi.Selected = True
-                            lbi.EnsureVisible()
-                        Else
-                            lbi = LB.Items(SelIndex + 1)
-                            lbi.Selected = True
-                            lbi.EnsureVisible()
-                        End If
+                    ' With nothing selected, SelIndex stays -1, so the first item is selected.
+                    SelIndex = -1
+                    If LB.SelectedItems.Count Then SelIndex = LB.SelectedItems.Item(0).Index
+                    ' The selection is cleared before the neighbour is selected, so exactly one
+                    ' item stays selected.
+                    LB.SelectedItems.Clear()
+                    If SelIndex = LB.Items.Count - 1 Then
+                        lbi = LB.Items(0)
+                        lbi.Selected = True
+                        lbi.EnsureVisible()
+                    Else
+                        lbi = LB.Items(SelIndex + 1)
+                        lbi.Selected = True
+                        lbi.EnsureVisible()
                     End If
                 End If
             Case ControlType.DateTimePicker
                 Dim DP As System.Windows.Forms.DateTimePicker = p_Control
-                ' Steps one day at a time and wraps from MaxDate to MinDate; AddDays keeps the
-                ' time of day.
-                If DP.Value = DP.MaxDate Then
+                ' Steps one day at a time and wraps to MinDate when a day's step would pass MaxDate;
+                ' AddDays keeps the time of day.
+                If DP.Value.AddDays(1) > DP.MaxDate Then
                     DP.Value = DP.MinDate
                 Else
                     DP.Value = DP.Value.AddDays(1)
@@ -240,25 +244,25 @@ Public Class NavigationButton
                 If LB.Items.Count Then
                     'It is possible to have more than on item selected
                     'However, we will assume that we will only do the first one
-                    If LB.SelectedItems.Count = 1 Then
-                        SelIndex = LB.SelectedItems.Item(0).Index
-                        LB.SelectedItems.Item(0).Selected = False
-                        ' Stepping back from the first item wraps to the last.
-                        If SelIndex = 0 Then
-                            lbi = LB.Items(LB.Items.Count - 1)
-                            lbi.Selected = True
-                            lbi.EnsureVisible()
-                        Else
-                            lbi = LB.Items(SelIndex - 1)
-                            lbi.Selected = True
-                            lbi.EnsureVisible()
-                        End If
+                    ' With nothing selected, SelIndex stays 0, so the last item is selected.
+                    SelIndex = 0
+                    If LB.SelectedItems.Count Then SelIndex = LB.SelectedItems.Item(0).Index
+                    LB.SelectedItems.Clear()
+                    ' Stepping back from the first item wraps to the last.
+                    If SelIndex = 0 Then
+                        lbi = LB.Items(LB.Items.Count - 1)
+                        lbi.Selected = True
+                        lbi.EnsureVisible()
+                    Else
+                        lbi = LB.Items(SelIndex - 1)
+                        lbi.Selected = True
+                        lbi.EnsureVisible()
                     End If
                 End If
             Case ControlType.DateTimePicker
                 Dim DP As System.Windows.Forms.DateTimePicker = p_Control
-                ' Wraps from MinDate to MaxDate, mirroring GoNext.
-                If DP.Value = DP.MinDate Then
+                ' Wraps to MaxDate when a day's step would pass MinDate, mirroring GoNext.
+                If DP.Value.AddDays(-1) < DP.MinDate Then
                     DP.Value = DP.MaxDate
                 Else
                     DP.Value = DP.Value.AddDays(-1)
