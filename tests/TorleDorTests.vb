@@ -125,6 +125,9 @@ Public Class TorleDorTests
     <Fact>
     Public Sub NumericTextBoxLimitsPointsDecimalsAndSignsAndFormatsOnLeaving()
         Dim box As New NumericTextBox With {.AcceptsDecimal = True, .AcceptsHyphen = True, .NumDecimalPlaces = 2, .Text = "1.25"}
+        Dim heard As New List(Of String)
+        AddHandler box.KeyPress, Sub(sender, e) heard.Add(e.KeyChar)
+        AddHandler box.Leave, Sub(sender, e) heard.Add(box.Text)
         box.SelectionStart = 4
         Assert.Equal("", Accepted(box, "7.-"))
         box.SelectionStart = 0
@@ -144,6 +147,7 @@ Public Class TorleDorTests
         box.Text = "x"
         Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("x", box.Text)
+        Assert.Equal({"7", ".", "-", "7", "-", "-", ".", "-3.50", "x"}, heard)
     End Sub
 
     <Fact>

@@ -48,9 +48,9 @@ Public Class NumericTextBox
         End Get
     End Property
 
-    Public ReadOnly Property DecimalValue() As Double
+    Public ReadOnly Property DecimalValue() As Decimal
         Get
-            Dim dblRetVal As Double
+            Dim dblRetVal As Decimal
             Try
                 dblRetVal = CDec(Text)
             Catch ex As Exception
@@ -115,7 +115,7 @@ Public Class NumericTextBox
             ' The minus sign is accepted only at the first position, and only once.
             Case 45 'Check for minus sign by itself
                 If _AcceptsHyphen AndAlso Me.SelectionStart = 0 AndAlso Me.Text.IndexOf("-", Me.SelectionLength) = -1 AndAlso Not MaxDecimalPlacesReached() Then e.Handled = False Else e.Handled = True
-            Case 8, 13   'Backspace or Enter is allowed
+            Case 1, 3, 8, 13, 22, 24   'Backspace, Enter and Ctrl+A, C, V, X are allowed
                 e.Handled = False
             Case 46 'Check for decimal point
                 If _AcceptsDecimal Then
@@ -128,12 +128,13 @@ Public Class NumericTextBox
                 Else
                     e.Handled = True
                 End If
-            ' Only keystrokes are filtered; text assigned through the Text property never passes
-            ' through here.
+            ' Only keystrokes are filtered; text assigned through the Text property or pasted never
+            ' passes through here.
             Case Else
                 'Do not handle all other characters
                 e.Handled = True
         End Select
+        MyBase.OnKeyPress(e)
     End Sub
 
     ''' <summary>
@@ -148,18 +149,19 @@ Public Class NumericTextBox
             Catch
             End Try
         End If
+        MyBase.OnLeave(e)
 
     End Sub
 
     ''' <summary>
-    ''' Counts the characters after the point and returns True only when that count equals
+    ''' Counts the characters after the point and returns True when that count is at least
     ''' NumDecimalPlaces: "3.14" gives 2. Without a point it returns False.
     ''' </summary>
     Private Function MaxDecimalPlacesReached() As Boolean
 
         If Me.Text.IndexOf(".") <> -1 Then
             Dim DecimalPlaces As Integer = Me.Text.Length - (Me.Text.IndexOf(".") + 1)
-            MaxDecimalPlacesReached = (DecimalPlaces = _NumDecimalPlaces)
+            MaxDecimalPlacesReached = (DecimalPlaces >= _NumDecimalPlaces)
         Else
             'No decimal point...if we are here then decimal is allowed
         End If
