@@ -176,6 +176,12 @@ Public Class TorleDorTests
         Assert.Equal(New Size(50, 4), across.Size)
         Assert.Equal(New Size(4, 50), down.Size)
         Assert.Equal(BorderStyle.Fixed3D, down.BorderStyle)
+        Dim told As New List(Of Size)
+        AddHandler across.SizeChanged, Sub(sender, e) told.Add(across.Size)
+        AddHandler down.Resize, Sub(sender, e) told.Add(down.Size)
+        across.Width = 60
+        down.Height = 70
+        Assert.Equal({New Size(60, 4), New Size(4, 70)}, told)
     End Sub
 
     <Fact>

@@ -10,5 +10,6 @@ Public Class HorizontalDivider
     Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
         ' Height is forced back to 4 on every resize; only width can change.
         MyClass.Height = 4
+        MyBase.OnSizeChanged(e)
     End Sub
 End Class

@@ -11,5 +11,6 @@ Public Class VerticalDivider
     Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
         ' Width is forced back to 4 on every resize; only height can change.
         MyClass.Width = 4        
+        MyBase.OnSizeChanged(e)
     End Sub
 End Class
