@@ -300,6 +300,9 @@ Public Class TorleDorTests
                 g.CopyFromScreen(button.PointToScreen(New Point(50, 4)), Point.Empty, New Size(1, 1))
                 Assert.True(Near(Color.Red, screen.GetPixel(0, 0)), screen.GetPixel(0, 0).ToString)
             End Using
+            Using bmp As Bitmap = Snapshot(button)
+                Assert.True(Near(Color.Red, bmp.GetPixel(50, 4)), bmp.GetPixel(50, 4).ToString)
+            End Using
         End Using
     End Sub
 

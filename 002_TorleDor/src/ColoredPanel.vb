@@ -102,10 +102,13 @@ Public Class ColoredPanel
             aft = New LinearGradientBrush(bottomRect, m_EndColor, m_StartColor, dir)
             g.FillRectangle(fore, topRect)
             g.FillRectangle(aft, bottomRect)
+            fore.Dispose()
+            aft.Dispose()
         Else
             Dim moonRect As New Rectangle(0, 0, Width, Height)
             Dim moonLight As Brush = New LinearGradientBrush(moonRect, m_StartColor, m_EndColor, dir)
             g.FillRectangle(moonLight, moonRect)
+            moonLight.Dispose()
         End If
     End Sub
 

@@ -92,7 +92,7 @@ Public Class IndentedTextBox
     End Property
 
     Public Function Focus() As Boolean
-        TextBox.Focus()
+        Return TextBox.Focus()
     End Function
 
     Public Sub Clear()

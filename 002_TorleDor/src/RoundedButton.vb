@@ -78,7 +78,7 @@ Public Class RoundedButton
     End Property
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim g As System.Drawing.Graphics = Me.CreateGraphics()
+        Dim g As System.Drawing.Graphics = e.Graphics
         Dim gp As System.Drawing.Drawing2D.GraphicsPath
         Dim sb As System.Drawing.Brush
         Dim sz As System.Drawing.Size
@@ -110,8 +110,11 @@ Public Class RoundedButton
         gp.CloseFigure()
 
         Dim rg As New System.Drawing.Region(gp)
+        Dim oldRegion As System.Drawing.Region = Me.Region
         ' The Region clips both drawing and mouse hits to the rounded shape.
         Me.Region = rg
+        If Not oldRegion Is Nothing Then oldRegion.Dispose()
+        gp.Dispose()
 
         ' Centres the text: on a 64-wide button with text 30 wide, sX = 32 - 15 = 17.
         sz = e.Graphics.MeasureString(strText, Me.Font).ToSize()
@@ -120,6 +123,8 @@ Public Class RoundedButton
 
         g.FillRectangle(sb, rect)
         g.DrawString(strText, Me.Font, sbf, sX, sY)
+        sb.Dispose()
+        sbf.Dispose()
 
     End Sub
 
