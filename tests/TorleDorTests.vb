@@ -57,6 +57,7 @@ Public Class TorleDorTests
         Dim picker As New DateTimePicker With {.MinDate = #1/1/2020#, .MaxDate = #1/3/2020#, .Value = #1/1/2020#}
         Dim nav As New NavigationButton
         Using f As Form = Hosted(combo, view, picker, nav)
+            Go(nav, NavigationButton.Navigate.NextItem)
             nav.BoundedControl = combo
             Go(nav, NavigationButton.Navigate.PreviousItem)
             Assert.Equal(1, combo.SelectedIndex)
@@ -76,6 +77,12 @@ Public Class TorleDorTests
             Go(nav, NavigationButton.Navigate.NextItem)
             Go(nav, NavigationButton.Navigate.NextItem)
             Assert.Equal(#1/2/2020#, picker.Value)
+            picker.Value = #1/2/2020 12:00:00 PM#
+            Go(nav, NavigationButton.Navigate.NextItem)
+            Assert.Equal(#1/1/2020#, picker.Value)
+            picker.Value = #1/1/2020 12:00:00 PM#
+            Go(nav, NavigationButton.Navigate.PreviousItem)
+            Assert.Equal(#1/3/2020#, picker.Value)
         End Using
     End Sub
 
@@ -118,11 +125,17 @@ Public Class TorleDorTests
     <Fact>
     Public Sub NumericTextBoxLimitsPointsDecimalsAndSignsAndFormatsOnLeaving()
         Dim box As New NumericTextBox With {.AcceptsDecimal = True, .AcceptsHyphen = True, .NumDecimalPlaces = 2, .Text = "1.25"}
+        Dim heard As New List(Of String)
+        AddHandler box.KeyPress, Sub(sender, e) heard.Add(e.KeyChar)
+        AddHandler box.Leave, Sub(sender, e) heard.Add(box.Text)
         box.SelectionStart = 4
         Assert.Equal("", Accepted(box, "7.-"))
         box.SelectionStart = 0
         Assert.Equal("7", Accepted(box, "7"))
         box.Text = "1"
+        box.SelectionStart = 1
+        Assert.Equal("", Accepted(box, "-"))
+        box.SelectionStart = 0
         Assert.Equal("-", Accepted(box, "-"))
         box.AcceptsDecimal = False
         Assert.Equal("", Accepted(box, "."))
@@ -130,10 +143,11 @@ Public Class TorleDorTests
         box.DataFormat = "0.00"
         box.Text = "-3.5"
         Raise(box, "OnLeave", EventArgs.Empty)
-        Assert.Equal("3.50", box.Text)
+        Assert.Equal("-3.50", box.Text)
         box.Text = "x"
         Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("x", box.Text)
+        Assert.Equal({"7", ".", "-", "7", "-", "-", ".", "-3.50", "x"}, heard)
     End Sub
 
     <Fact>
@@ -162,6 +176,12 @@ Public Class TorleDorTests
         Assert.Equal(New Size(50, 4), across.Size)
         Assert.Equal(New Size(4, 50), down.Size)
         Assert.Equal(BorderStyle.Fixed3D, down.BorderStyle)
+        Dim told As New List(Of Size)
+        AddHandler across.SizeChanged, Sub(sender, e) told.Add(across.Size)
+        AddHandler down.Resize, Sub(sender, e) told.Add(down.Size)
+        across.Width = 60
+        down.Height = 70
+        Assert.Equal({New Size(60, 4), New Size(4, 70)}, told)
     End Sub
 
     <Fact>
@@ -279,6 +299,9 @@ Public Class TorleDorTests
             Using screen As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(screen)
                 g.CopyFromScreen(button.PointToScreen(New Point(50, 4)), Point.Empty, New Size(1, 1))
                 Assert.True(Near(Color.Red, screen.GetPixel(0, 0)), screen.GetPixel(0, 0).ToString)
+            End Using
+            Using bmp As Bitmap = Snapshot(button)
+                Assert.True(Near(Color.Red, bmp.GetPixel(50, 4)), bmp.GetPixel(50, 4).ToString)
             End Using
         End Using
     End Sub
