@@ -65,6 +65,8 @@ Public Class TorleDorTests
             Assert.Equal(0, combo.SelectedIndex)
 
             nav.BoundedControl = view
+            Go(nav, NavigationButton.Navigate.NextItem)
+            Assert.Equal({0}, view.SelectedIndices.Cast(Of Integer))
             Go(nav, NavigationButton.Navigate.LastItem)
             Go(nav, NavigationButton.Navigate.NextItem)
             Assert.Equal({0}, view.SelectedIndices.Cast(Of Integer))
@@ -115,7 +117,7 @@ Public Class TorleDorTests
     <Fact>
     Public Sub NumericTextBoxFiltersKeysAndGivesItsValues()
         Dim box As New NumericTextBox With {.AcceptsDecimal = True}
-        Assert.Equal("5." & vbBack & vbCr, Accepted(box, "5a.- " & vbBack & vbCr))
+        Assert.Equal("5." & vbBack & vbCr & ChrW(22), Accepted(box, "5a.- " & vbBack & vbCr & ChrW(22)))
         box.Text = "2.5"
         Assert.Equal({2.0, 2.5, 2.5}, {box.IntegerValue, box.DoubleValue, box.DecimalValue})
         box.Text = "two"
@@ -130,6 +132,10 @@ Public Class TorleDorTests
         AddHandler box.Leave, Sub(sender, e) heard.Add(box.Text)
         box.SelectionStart = 4
         Assert.Equal("", Accepted(box, "7.-"))
+        box.Text = "1.257"
+        box.SelectionStart = 5
+        Assert.Equal("", Accepted(box, "7"))
+        box.Text = "1.25"
         box.SelectionStart = 0
         Assert.Equal("7", Accepted(box, "7"))
         box.Text = "1"
@@ -147,7 +153,7 @@ Public Class TorleDorTests
         box.Text = "x"
         Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("x", box.Text)
-        Assert.Equal({"7", ".", "-", "7", "-", "-", ".", "-3.50", "x"}, heard)
+        Assert.Equal({"7", ".", "-", "7", "7", "-", "-", ".", "-3.50", "x"}, heard)
     End Sub
 
     <Fact>
