@@ -107,6 +107,7 @@ Public Class AdminTests
         AddTest(ann, "A-new", 0, True, True, 80)
         AddTest(ann, "A-hidden", 1, False, False)
         AddTest(bob, "B-old", 2, False, True)
+        AddTest(bob, "B-march", (Today - New Date(2024, 3, 5)).Days, False, True)
         Dim main As frmMain = Start()
         ' Starts with all students and the new tests, new ones green.
         Assert.Equal("All Students", main.cboStudents.Text)
@@ -119,8 +120,8 @@ Public Class AdminTests
         End With
         ' All, newest first; the hidden one bold, old ones not green.
         main.cboView.SelectedIndex = 0
-        Assert.Equal("A-new,A-hidden,B-old", Listed(main))
-        Assert.Equal({False, True, False}, main.lvwTests.Items.Cast(Of ListViewItem).Select(Function(i) i.Font.Bold).ToArray())
+        Assert.Equal("A-new,A-hidden,B-old,B-march", Listed(main))
+        Assert.Equal({False, True, False, False}, main.lvwTests.Items.Cast(Of ListViewItem).Select(Function(i) i.Font.Bold).ToArray())
         Assert.NotEqual(Color.Green, main.lvwTests.Items(2).ForeColor)
         main.cboView.SelectedIndex = 2
         Assert.Equal("A-hidden", Listed(main))
@@ -128,7 +129,7 @@ Public Class AdminTests
         main.cboStudents.SelectedIndex = 2
         Assert.Equal("", Listed(main))
         main.cboView.SelectedIndex = 0
-        Assert.Equal("B-old", Listed(main))
+        Assert.Equal("B-old,B-march", Listed(main))
         ' By date with the day buttons.
         main.cboStudents.SelectedIndex = 0
         Assert.False(main.pnlCalendar.Visible)
@@ -141,6 +142,15 @@ Public Class AdminTests
         Assert.Equal("B-old", Listed(main))
         main.btnNextDay.PerformClick()
         Assert.Equal("A-hidden", Listed(main))
+        ' The same day where dates are written day first.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            main.dtpDate.Value = New Date(2024, 3, 5)
+            Assert.Equal("B-march", Listed(main))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Quit(main)
     End Sub
 

@@ -302,8 +302,9 @@ Partial Public Class frmMain
 					strFilter = strFilter & " AND "
 				End If
 
-				' This is an equality on the whole date value, including the time part.
-				strFilter = strFilter & "DateCompleted = #" & dtpDate.Value & "#"
+				' This is an equality on the whole date value, including the time part, written in
+				' the invariant (month-first) form that the filter reads.
+				strFilter = strFilter & "DateCompleted = #" & dtpDate.Value.ToString(Globalization.CultureInfo.InvariantCulture) & "#"
 		End Select
 
 		'Finally, set the filter on the view
