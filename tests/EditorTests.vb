@@ -231,6 +231,9 @@ Public Class EditorTests
                  s.btnTestDown.PerformClick()
                  Assert.Equal("Test A,Test C,Test B", Items(s.lstTests))
                  Assert.Equal(2, s.lstTests.SelectedIndex)
+                 ' A subcategory without units shows no tests, and Down then moves none.
+                 s.lstSubcategories.SelectedIndex = 1
+                 s.btnTestDown.PerformClick()
              End Sub,
              Sub() Assert.Equal("Test A:0,Test C:1,Test B:2", Db("SELECT group_concat(TestName || ':' || TestPosition) FROM (SELECT * FROM Tests WHERE UnitID = 1 ORDER BY TestPosition)")))
     End Sub
@@ -257,6 +260,15 @@ Public Class EditorTests
                  s.lstSubcategories.SelectedIndex = 1
                  SendTo(s, "mnuSubcategories", s.mnuSendToCategory)
                  Assert.Equal("Algebra", Items(s.lstSubcategories))
+                 ' From an empty list nothing is sent.
+                 Named(s, "btnNewUnit_Click", "Unit 0")
+                 SendTo(s, "mnuTests", s.mnuSendToUnit)
+                 Named(s, "btnNewSubcategory_Click", "Aardvark")
+                 SendTo(s, "mnuUnits", s.mnuSendToSubcategory)
+                 Named(s, "btnNewCategory_Click", "Art")
+                 SendTo(s, "mnuSubcategories", s.mnuSendToCategory)
+                 s.cboCategories.SelectedIndex = 1
+                 Assert.Equal("Aardvark,Algebra", Items(s.lstSubcategories))
              End Sub,
              Sub()
                  Assert.Equal("2", Db("SELECT UnitID FROM Tests WHERE TestName = 'Test C'"))

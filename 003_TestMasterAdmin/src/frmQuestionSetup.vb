@@ -403,8 +403,9 @@ Public Class frmQuestionSetup
             Dim intPosition As Integer = .SelectedIndex
             Dim drwTest As DataRow = CurTestRow()
 
-            ' The last test in the unit cannot move further down.
-            If intPosition < dvwTests.Count - 1 Then
+            ' The last test in the unit cannot move further down, and -1 means nothing is selected
+            ' (dvwTests may still hold an earlier unit's tests); in both cases nothing happens.
+            If intPosition > -1 And intPosition < dvwTests.Count - 1 Then
                 ' Fetched before any position changes, for the same reason as when moving up.
                 Dim drvNextTest As DataRow = dvwTests.Item(lstTests.SelectedIndex + 1).Row
 
@@ -473,6 +474,8 @@ Public Class frmQuestionSetup
         ' item per view row in view order.
         Dim drwCategory As DataRow = dvwCategories.Item(mnuCategory.Index).Row
         Dim drwSubcategory As DataRow = CurSubcategoryRow()
+        ' An empty list has no subcategory to send.
+        If drwSubcategory Is Nothing Then Exit Sub
 
         ' Changing CategoryID moves the subcategory out of the current category's filter. The
         ' reload then finds no match for its ID and selects the first remaining entry.
@@ -484,6 +487,7 @@ Public Class frmQuestionSetup
         Dim mnuSubcategory As MenuItem = CType(sender, MenuItem)
         Dim drwSubcategory As DataRow = dvwSubcategories.Item(mnuSubcategory.Index).Row
         Dim drwUnit As DataRow = CurUnitRow()
+        If drwUnit Is Nothing Then Exit Sub
 
         drwUnit("SubcategoryID") = CType(drwSubcategory("SubcategoryID"), Integer)
         LoadUnits(CType(drwUnit("UnitID"), Integer))
@@ -493,6 +497,7 @@ Public Class frmQuestionSetup
         Dim mnuUnit As MenuItem = CType(sender, MenuItem)
         Dim drwUnit As DataRow = dvwUnits.Item(mnuUnit.Index).Row
         Dim drwTest As DataRow = CurTestRow()
+        If drwTest Is Nothing Then Exit Sub
         Dim intOldPosition As Integer = CType(drwTest("TestPosition"), Integer)
         Dim childRow As DataRow
 
