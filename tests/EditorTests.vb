@@ -307,8 +307,17 @@ Public Class EditorTests
                           Assert.Same(q.tabFIB, q.tabAnswers.SelectedTab)
                           q.txtQuestion.Text = "Q2"
                           Assert.Equal("1:Q1,2:Q2", Listed(q))
+                          ' A click on an empty part of the list clears the selection; typing, Up,
+                          ' Down and a type change then act on the question shown.
+                          q.lvwQuestions.Items(1).Selected = False
+                          q.txtQuestion.Text = "Q2b"
+                          q.btnQuestionUp.PerformClick()
+                          q.btnQuestionDown.PerformClick()
+                          Assert.Equal("1:Q1,2:Q2b", Listed(q))
+                          q.cboQuestionType.SelectedIndex = TestQuestionType.Essay
+                          Assert.Same(q.tabEssay, q.tabAnswers.SelectedTab)
                       End Sub,
-                      Sub() Assert.Equal("1:Q1,2:Q2", Stored()))
+                      Sub() Assert.Equal("1:Q1:0,2:Q2b:4", Db("SELECT group_concat(QuestionNumber || ':' || Question || ':' || QuestionType) FROM (SELECT * FROM FillInTheBlank ORDER BY QuestionNumber)")))
     End Sub
 
     <Fact>

@@ -206,7 +206,13 @@ Public Class frmCreateQuestions
         Me.Startup = True
 
         'Modify this routine according to the type of question selected.
-        CurrentQuestion = GetQuestionByNumber(CType(lvwQuestions.SelectedItems.Item(0).Text, Integer))
+        ' With nothing selected (a click on an empty part of the list clears the selection) the
+        ' question on screen keeps its number, so that number is loaded.
+        If lvwQuestions.SelectedItems.Count = 0 Then
+            CurrentQuestion = GetQuestionByNumber(CurrentQuestion.GetQuestionNumber)
+        Else
+            CurrentQuestion = GetQuestionByNumber(CType(lvwQuestions.SelectedItems.Item(0).Text, Integer))
+        End If
         ' The combo items must be in TestQuestionType order, because the enum value is used
         ' directly as the item index and back again.
         cboQuestionType.SelectedIndex = CurrentQuestion.GetQuestionType
@@ -802,6 +808,7 @@ Public Class frmCreateQuestions
     Private Sub btnQuestionUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuestionUp.Click
         'Moves the question up in the list
 
+        If lvwQuestions.SelectedItems.Count = 0 Then Exit Sub
         If lvwQuestions.SelectedItems.Item(0).Index = 0 Then Exit Sub
 
         ' Moving swaps question numbers with the neighbour and rebuilds the list, so the selection
@@ -821,6 +828,7 @@ Public Class frmCreateQuestions
     Private Sub btnQuestionDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuestionDown.Click
         'Moves the question down in the list
 
+        If lvwQuestions.SelectedItems.Count = 0 Then Exit Sub
         If lvwQuestions.SelectedItems.Item(0).Index = lvwQuestions.Items.Count - 1 Then Exit Sub
 
         Dim CurQuestionNumber As Integer
@@ -855,11 +863,12 @@ Public Class frmCreateQuestions
     End Sub
 
     ''' <summary>
-    ''' Needs a selected list item; the edited text is mirrored live into the question column.
+    ''' The edited text is mirrored live into the question column of the current question's row
+    ''' (row i shows question number i + 1), whether or not that row is selected.
     ''' </summary>
     Private Sub txtQuestion_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQuestion.TextChanged
         'Updates the listview if text is added to the question
-        lvwQuestions.SelectedItems.Item(0).SubItems(1).Text = txtQuestion.Text
+        lvwQuestions.Items(CurrentQuestion.GetQuestionNumber - 1).SubItems(1).Text = txtQuestion.Text
     End Sub
 
 #End Region
