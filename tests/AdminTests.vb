@@ -508,6 +508,26 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub ResultsOpenWithAScriptureAnswerWhosePassageIsGone()
+        NewDataFolder()
+        Dim test As Integer = AddTest(AddStudent("Ann", "Avery"), "Quiz", 0, True, True, 50)
+        AddAnswer(test, 1, "right", "right", 50)
+        ' The last answer is a scripture answer (type 8) for pace number 7, which Scriptures lacks.
+        NewKey("INSERT INTO Answers(CompletedTestID, QuestionNumber, QuestionType, Question, PointsAvailable, PointsAwarded) VALUES (?, 2, 8, '7', 0, 0)", test)
+        Dim main As frmMain = Start()
+        Dim done As DataRow = tblCompletedTests.Rows(0)
+        Using r As New frmTestResults(done.GetParentRow(Students_CompletedTests), done)
+            ' Load is called first so that a failure in it fails here; Show then loads the form on screen.
+            CallPrivate(r, "frmTestResults_Load", r, EventArgs.Empty)
+            r.Show()
+            Assert.Equal("2 50.00%", r.lvwQuestions.Items.Count & " " & r.lblScore.Text)
+            r.lvwQuestions.Items(1).Selected = True
+            Assert.Equal(0, r.pnlAnswers.Controls.Count)
+        End Using
+        Quit(main)
+    End Sub
+
+    <Fact>
     Public Sub StudentButtonsSkipAllStudentsAndWrapAround()
         NewDataFolder()
         AddStudent("Ann", "Avery")

@@ -65,9 +65,10 @@ Public Class frmTestResults
     Private Sub SetupScripture()
 
         ' For a scripture answer the Question column holds the PaceNumber used to find its passage
-        ' row.
-        CurScriptureRow = tblScriptures.Select("PaceNumber = " & _
-        dvwAnswers.Item(dvwAnswers.Count - 1).Row("Question").ToString)(0)
+        ' row; with no such row CurScriptureRow stays Nothing.
+        Dim drwScriptures() As DataRow = tblScriptures.Select("PaceNumber = " & _
+        dvwAnswers.Item(dvwAnswers.Count - 1).Row("Question").ToString)
+        If drwScriptures.Length > 0 Then CurScriptureRow = drwScriptures(0)
 
         If Not CurScriptureRow Is Nothing Then
             CurScripture = _
@@ -338,6 +339,8 @@ Public Class frmTestResults
 
             Case TestQuestion.TestQuestionType.Scripture
 
+                ' Without its passage row there is no passage to show.
+                If CurScripture Is Nothing Then Exit Select
                 ' Boxes are keyed by their index so ShowScripture can pair box i with
                 ' GetTextBox(i).
                 ScriptureBoxes.Clear()
