@@ -969,6 +969,7 @@ Public Class frmCreateQuestions
             End If
 
             LoadListView(0)
+            CalculateTotalPoints()
         End If
 
     End Sub

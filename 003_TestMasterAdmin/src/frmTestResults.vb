@@ -165,7 +165,10 @@ Public Class frmTestResults
         dvwListItems.Sort = "ListItemPosition"
 
         ' Each question rebuilds the panel from nothing, which also removes the designer's Label1
-        ' on the first display.
+        ' on the first display. The removed controls are disposed, so their handles are let go.
+        Do While pnlAnswers.Controls.Count > 0
+            pnlAnswers.Controls(0).Dispose()
+        Loop
         pnlAnswers.Controls.Clear()
         ' The toggle button is shown again only for a scripture question.
         btnShowScripture.Hide()
@@ -410,6 +413,8 @@ Public Class frmTestResults
                 Next
 
         End Select
+
+        g.Dispose()
 
     End Sub
 
