@@ -143,14 +143,10 @@ Public Class AdminTests
         main.btnNextDay.PerformClick()
         Assert.Equal("A-hidden", Listed(main))
         ' The same day where dates are written day first.
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-        Try
-            main.dtpDate.Value = New Date(2024, 3, 5)
-            Assert.Equal("B-march", Listed(main))
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        InCulture("en-GB", Sub()
+                               main.dtpDate.Value = New Date(2024, 3, 5)
+                               Assert.Equal("B-march", Listed(main))
+                           End Sub)
         Quit(main)
     End Sub
 

@@ -449,13 +449,7 @@ Public Class StudentTests
         Check()
         Assert.Equal("87.50%", score)
         ' Picked on a machine whose dates read day first (21/03/2024).
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-        Try
-            main.calTests.SelectionStart = earlier
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        InCulture("en-GB", Sub() main.calTests.SelectionStart = earlier)
         Assert.Equal({"Exodus Quiz 70.00%"}, main.lvwTests.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(2).Text))
         Finish(main)
     End Sub

@@ -163,6 +163,17 @@ Public Module Support
     End Function
 
     ''' <summary>Calls a Private click handler (name) of a form with empty event arguments.</summary>
+    ''' <summary>Runs action where dates are written as the named culture writes them.</summary>
+    Public Sub InCulture(ByVal name As String, ByVal action As Action)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            action()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     Public Sub Click(ByVal target As Object, ByVal name As String)
         CallPrivate(target, name, target, EventArgs.Empty)
     End Sub

@@ -513,12 +513,10 @@ Public Class frmTakeTest
         tabTest.SelectedTab = tabListItems
         lblListItemsQuestion.Text = CurQuestion.GetQuestion
         ' The boxes of the last list question are released, not only removed.
-        Dim OldBoxes(pnlListItems.Controls.Count - 1) As Control
-        pnlListItems.Controls.CopyTo(OldBoxes, 0)
+        Do While pnlListItems.Controls.Count > 0
+            pnlListItems.Controls(0).Dispose()
+        Loop
         pnlListItems.Controls.Clear()
-        For Each OldBox As Control In OldBoxes
-            OldBox.Dispose()
-        Next
         Dim ListItems As SortedList = CurQuestion.GetListItems
         '1. find the longest list item!
         Dim TextBoxSize As SizeF
@@ -597,14 +595,12 @@ Public Class frmTakeTest
         With CurQuestion
             tabTest.SelectedTab = tabScripture
             ' The labels and boxes of the last visit are released, with the fonts made for them.
-            Dim OldControls(pnlBlanks.Controls.Count - 1) As Control
-            pnlBlanks.Controls.CopyTo(OldControls, 0)
-            pnlBlanks.Controls.Clear()
-            For Each OldControl As Control In OldControls
-                Dim OldFont As Font = OldControl.Font
-                OldControl.Dispose()
+            Do While pnlBlanks.Controls.Count > 0
+                Dim OldFont As Font = pnlBlanks.Controls(0).Font
+                pnlBlanks.Controls(0).Dispose()
                 OldFont.Dispose()
-            Next
+            Loop
+            pnlBlanks.Controls.Clear()
             'label loop
             For i = 0 To .GetNumLabels - 1
                 Dim ScriptureLabel As ScriptureQuestion.ScriptureControl = .GetLabel(i)
