@@ -68,9 +68,7 @@ Public Class ListItem
     ''' Removing shifts the positions of later items down by one.
     ''' </summary>
     Public Sub RemoveFromList()
-        Dim tmpParent As ListQuestion
-        tmpParent = ParentQuestion
-        tmpParent.Remove(Me)
+        ParentQuestion.Remove(Me)
     End Sub
 
 End Class

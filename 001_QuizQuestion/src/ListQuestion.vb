@@ -28,7 +28,7 @@ Public Class ListQuestion
     ''' </summary>
     Public Sub AddItem(ByVal NewListItem As ListItem)
         ListItems.Add(NewListItem.GetListPosition(), NewListItem)
-        AddHandler CType(NewListItem, ListItem).StudentAnswerChanged, AddressOf StudentAnswerChanged
+        AddHandler NewListItem.StudentAnswerChanged, AddressOf StudentAnswerChanged
     End Sub
 
     Public Function GetListItems() As SortedList

@@ -67,7 +67,6 @@ Public Class MultipleChoiceQuestion
         tmpChoices = New ArrayList
         Dim max As Integer = Incorrect.GetUpperBound(0)
         Dim rc As New RandomCycle(0, max)
-        Dim NewArray As String()
 
         For i = 0 To max
             ' An index of 0 stands for the correct answer.
@@ -82,14 +81,11 @@ Public Class MultipleChoiceQuestion
         ' Only 2 to 4 choices are handled; any other count leaves Choice unset.
         Select Case tmpChoices.Count
             Case 2
-                NewArray = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString}
-                Choice = NewArray
+                Choice = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString}
             Case 3
-                NewArray = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString, tmpChoices(2).ToString}
-                Choice = NewArray
+                Choice = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString, tmpChoices(2).ToString}
             Case 4
-                NewArray = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString, tmpChoices(2).ToString, tmpChoices(3).ToString}
-                Choice = NewArray
+                Choice = New String() {"", tmpChoices(0).ToString, tmpChoices(1).ToString, tmpChoices(2).ToString, tmpChoices(3).ToString}
         End Select
     End Sub
 
