@@ -11,7 +11,7 @@ Public Class AutoEntryComboBox
     ''' <summary>
     ''' Runs on KeyUp, after the typed key has already changed Text.
     ''' </summary>
-    Private Sub AutoEntryComboBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub AutoEntryComboBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Dim idx As Integer
         Dim o As Object
         Dim str As String

@@ -105,10 +105,10 @@ Public Class ColoredPanel
             fore.Dispose()
             aft.Dispose()
         Else
-            Dim moonRect As New Rectangle(0, 0, Width, Height)
-            Dim moonLight As Brush = New LinearGradientBrush(moonRect, m_StartColor, m_EndColor, dir)
-            g.FillRectangle(moonLight, moonRect)
-            moonLight.Dispose()
+            Dim fullRect As New Rectangle(0, 0, Width, Height)
+            Dim fill As Brush = New LinearGradientBrush(fullRect, m_StartColor, m_EndColor, dir)
+            g.FillRectangle(fill, fullRect)
+            fill.Dispose()
         End If
     End Sub
 

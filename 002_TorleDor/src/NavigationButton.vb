@@ -94,8 +94,8 @@ Public Class NavigationButton
     End Sub
 
     Private Sub GoFirst()
-        Dim LB As System.Windows.Forms.ListView
-        Dim lbi As System.Windows.Forms.ListViewItem
+        Dim LV As System.Windows.Forms.ListView
+        Dim lvi As System.Windows.Forms.ListViewItem
 
         Select Case CurControlType
             Case ControlType.ComboBox
@@ -103,19 +103,19 @@ Public Class NavigationButton
                 ' A non-zero count converts to True, so an empty list is left untouched.
                 If CB.Items.Count Then CB.SelectedIndex = 0
             Case ControlType.ListBox
-                Dim LL As System.Windows.Forms.ListBox = p_Control
-                If LL.Items.Count Then LL.SelectedIndex = 0
+                Dim LB As System.Windows.Forms.ListBox = p_Control
+                If LB.Items.Count Then LB.SelectedIndex = 0
             Case ControlType.ListView
-                LB = p_Control
-                If LB.Items.Count Then
+                LV = p_Control
+                If LV.Items.Count Then
                     ' All items are cleared first because a ListView may hold several selections;
                     ' afterwards only the target item is selected and scrolled into view.
-                    For Each lbi In LB.Items
-                        lbi.Selected = False
+                    For Each lvi In LV.Items
+                        lvi.Selected = False
                     Next
-                    lbi = LB.Items(0)
-                    lbi.Selected = True
-                    lbi.EnsureVisible()
+                    lvi = LV.Items(0)
+                    lvi.Selected = True
+                    lvi.EnsureVisible()
                 End If
             Case ControlType.DateTimePicker
                 Dim DP As System.Windows.Forms.DateTimePicker = p_Control
@@ -126,25 +126,25 @@ Public Class NavigationButton
     End Sub
 
     Private Sub GoLast()
-        Dim LB As System.Windows.Forms.ListView
-        Dim lbi As System.Windows.Forms.ListViewItem
+        Dim LV As System.Windows.Forms.ListView
+        Dim lvi As System.Windows.Forms.ListViewItem
 
         Select Case CurControlType
             Case ControlType.ComboBox
                 Dim CB As System.Windows.Forms.ComboBox = p_Control
                 If CB.Items.Count Then CB.SelectedIndex = CB.Items.Count - 1
             Case ControlType.ListBox
-                Dim LL As System.Windows.Forms.ListBox = p_Control
-                If LL.Items.Count Then LL.SelectedIndex = LL.Items.Count - 1
+                Dim LB As System.Windows.Forms.ListBox = p_Control
+                If LB.Items.Count Then LB.SelectedIndex = LB.Items.Count - 1
             Case ControlType.ListView
-                LB = p_Control
-                If LB.Items.Count Then
-                    For Each lbi In LB.Items
-                        lbi.Selected = False
+                LV = p_Control
+                If LV.Items.Count Then
+                    For Each lvi In LV.Items
+                        lvi.Selected = False
                     Next
-                    lbi = LB.Items(LB.Items.Count - 1)
-                    lbi.Selected = True
-                    lbi.EnsureVisible()
+                    lvi = LV.Items(LV.Items.Count - 1)
+                    lvi.Selected = True
+                    lvi.EnsureVisible()
                 End If
             Case ControlType.DateTimePicker
                 Dim DP As System.Windows.Forms.DateTimePicker = p_Control
@@ -154,8 +154,8 @@ Public Class NavigationButton
 
     Private Sub GoNext()
         'Sub takes care of moving the control it is bound to to the next record or row
-        Dim LB As System.Windows.Forms.ListView
-        Dim lbi As System.Windows.Forms.ListViewItem
+        Dim LV As System.Windows.Forms.ListView
+        Dim lvi As System.Windows.Forms.ListViewItem
         Dim SelIndex As Integer
 
         Select Case CurControlType
@@ -171,33 +171,33 @@ Public Class NavigationButton
                     End If
                 End If
             Case ControlType.ListBox
-                Dim LL As System.Windows.Forms.ListBox = p_Control
-                If LL.Items.Count Then
-                    If LL.SelectedIndex = LL.Items.Count - 1 Then
-                        LL.SelectedIndex = 0
+                Dim LB As System.Windows.Forms.ListBox = p_Control
+                If LB.Items.Count Then
+                    If LB.SelectedIndex = LB.Items.Count - 1 Then
+                        LB.SelectedIndex = 0
                     Else
-                        LL.SelectedIndex += 1
+                        LB.SelectedIndex += 1
                     End If
                 End If
             Case ControlType.ListView
-                LB = p_Control
-                If LB.Items.Count Then
+                LV = p_Control
+                If LV.Items.Count Then
                     'It is possible to have more than on item selected
                     'However, we will assume that we will only do the first one
                     ' With nothing selected, SelIndex stays -1, so the first item is selected.
                     SelIndex = -1
-                    If LB.SelectedItems.Count Then SelIndex = LB.SelectedItems.Item(0).Index
+                    If LV.SelectedItems.Count Then SelIndex = LV.SelectedItems.Item(0).Index
                     ' The selection is cleared before the neighbour is selected, so exactly one
                     ' item stays selected.
-                    LB.SelectedItems.Clear()
-                    If SelIndex = LB.Items.Count - 1 Then
-                        lbi = LB.Items(0)
-                        lbi.Selected = True
-                        lbi.EnsureVisible()
+                    LV.SelectedItems.Clear()
+                    If SelIndex = LV.Items.Count - 1 Then
+                        lvi = LV.Items(0)
+                        lvi.Selected = True
+                        lvi.EnsureVisible()
                     Else
-                        lbi = LB.Items(SelIndex + 1)
-                        lbi.Selected = True
-                        lbi.EnsureVisible()
+                        lvi = LV.Items(SelIndex + 1)
+                        lvi.Selected = True
+                        lvi.EnsureVisible()
                     End If
                 End If
             Case ControlType.DateTimePicker
@@ -214,8 +214,8 @@ Public Class NavigationButton
 
     Private Sub GoPrevious()
         'Sub takes care of moving the control it is bound to to the last record or row
-        Dim LB As System.Windows.Forms.ListView
-        Dim lbi As System.Windows.Forms.ListViewItem
+        Dim LV As System.Windows.Forms.ListView
+        Dim lvi As System.Windows.Forms.ListViewItem
         Dim SelIndex As Integer
 
         Select Case CurControlType
@@ -231,32 +231,32 @@ Public Class NavigationButton
                     End If
                 End If
             Case ControlType.ListBox
-                Dim LL As System.Windows.Forms.ListBox = p_Control
-                If LL.Items.Count Then
-                    If LL.SelectedIndex <= 0 Then
-                        LL.SelectedIndex = LL.Items.Count - 1
+                Dim LB As System.Windows.Forms.ListBox = p_Control
+                If LB.Items.Count Then
+                    If LB.SelectedIndex <= 0 Then
+                        LB.SelectedIndex = LB.Items.Count - 1
                     Else
-                        LL.SelectedIndex -= 1
+                        LB.SelectedIndex -= 1
                     End If
                 End If
             Case ControlType.ListView
-                LB = p_Control
-                If LB.Items.Count Then
+                LV = p_Control
+                If LV.Items.Count Then
                     'It is possible to have more than on item selected
                     'However, we will assume that we will only do the first one
                     ' With nothing selected, SelIndex stays 0, so the last item is selected.
                     SelIndex = 0
-                    If LB.SelectedItems.Count Then SelIndex = LB.SelectedItems.Item(0).Index
-                    LB.SelectedItems.Clear()
+                    If LV.SelectedItems.Count Then SelIndex = LV.SelectedItems.Item(0).Index
+                    LV.SelectedItems.Clear()
                     ' Stepping back from the first item wraps to the last.
                     If SelIndex = 0 Then
-                        lbi = LB.Items(LB.Items.Count - 1)
-                        lbi.Selected = True
-                        lbi.EnsureVisible()
+                        lvi = LV.Items(LV.Items.Count - 1)
+                        lvi.Selected = True
+                        lvi.EnsureVisible()
                     Else
-                        lbi = LB.Items(SelIndex - 1)
-                        lbi.Selected = True
-                        lbi.EnsureVisible()
+                        lvi = LV.Items(SelIndex - 1)
+                        lvi.Selected = True
+                        lvi.EnsureVisible()
                     End If
                 End If
             Case ControlType.DateTimePicker

@@ -50,13 +50,13 @@ Public Class NumericTextBox
 
     Public ReadOnly Property DecimalValue() As Decimal
         Get
-            Dim dblRetVal As Decimal
+            Dim decRetVal As Decimal
             Try
-                dblRetVal = CDec(Text)
+                decRetVal = CDec(Text)
             Catch ex As Exception
-                dblRetVal = 0.0
+                decRetVal = 0.0
             End Try
-            Return dblRetVal
+            Return decRetVal
         End Get
     End Property
 
@@ -143,7 +143,7 @@ Public Class NumericTextBox
     ''' </summary>
     Protected Overrides Sub OnLeave(ByVal e As System.EventArgs)
 
-        If (_DataFormat <> "") And (Me.Text <> "") And (Me.Text <> "") Then
+        If (_DataFormat <> "") And (Me.Text <> "") Then
             Try
                 Me.Text = Format(CDbl(Me.Text), _DataFormat)
             Catch
