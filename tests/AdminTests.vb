@@ -184,7 +184,7 @@ Public Class AdminTests
         main.btnFirstStudent.PerformClick()
         Assert.Equal("Ann Avery", main.cboStudents.Text)
         Answer("MessageBoxForm", DialogResult.Yes)
-        Click(main, "btnResetPassword_Click")
+        Click(main, "mnuResetPassword_Click")
         main.btnNextStudent.PerformClick()
         Assert.Equal("Bea Brown", main.cboStudents.Text)
         main.btnLastStudent.PerformClick()

@@ -439,7 +439,7 @@ Partial Public Class frmMain
 
 	End Sub
 
-	Private Sub btnResetPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuResetPassword.Click
+	Private Sub mnuResetPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuResetPassword.Click
 
 		If MessageBox.Show("Are you sure you want to reset " & cboStudents.SelectedItem.ToString & "'s password to ''password''?", "Reset Password", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 			CurStudentRow.Item("StudentPassword") = "password"
@@ -611,8 +611,7 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub Restore()
-		Dim blnSuccess As Boolean = True
-		If TestMasterBackup.RestoreBackup() = blnSuccess Then
+		If TestMasterBackup.RestoreBackup() Then
 			' This reruns the whole startup, including the logon. If the logon is not confirmed,
 			' the form closes.
 			Me.Startup()

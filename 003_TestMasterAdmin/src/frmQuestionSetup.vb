@@ -389,10 +389,10 @@ Public Class frmQuestionSetup
             If intPosition > 0 Then
                 ' Fetch the neighbouring row before writing either position, because each write
                 ' re-sorts dvwTests by TestPosition and the indexes shift under it.
-                Dim drvPrevTest As DataRow = dvwTests.Item(lstTests.SelectedIndex - 1).Row
+                Dim drwPrevTest As DataRow = dvwTests.Item(lstTests.SelectedIndex - 1).Row
 
                 drwTest("TestPosition") = intPosition - 1
-                drvPrevTest("TestPosition") = intPosition
+                drwPrevTest("TestPosition") = intPosition
                 LoadTests(CType(drwTest("TestID"), Integer))
             End If
         End With
@@ -407,10 +407,10 @@ Public Class frmQuestionSetup
             ' (dvwTests may still hold an earlier unit's tests); in both cases nothing happens.
             If intPosition > -1 And intPosition < dvwTests.Count - 1 Then
                 ' Fetched before any position changes, for the same reason as when moving up.
-                Dim drvNextTest As DataRow = dvwTests.Item(lstTests.SelectedIndex + 1).Row
+                Dim drwNextTest As DataRow = dvwTests.Item(lstTests.SelectedIndex + 1).Row
 
                 drwTest("TestPosition") = intPosition + 1
-                drvNextTest("TestPosition") = intPosition
+                drwNextTest("TestPosition") = intPosition
                 LoadTests(CType(drwTest("TestID"), Integer))
             End If
         End With

@@ -46,13 +46,12 @@ Public Class frmSettings
             NumAutoHideDays = numAutoHide.Value
             AdminPassword = txtPassword1.Text
 
-            ' Any value other than None closes the dialog. 7 is DialogResult.No and 6 is
-            ' DialogResult.Yes, so the caller sees Yes only when Change switched the current
-            ' directory.
+            ' Any value other than None closes the dialog, so the caller sees Yes only when Change
+            ' switched the current directory.
             If Directory.GetCurrentDirectory = OrigDirectoryLocation Then
-                Me.DialogResult = 7 '(don't reinitialize database)
+                Me.DialogResult = DialogResult.No '(don't reinitialize database)
             Else
-                Me.DialogResult = 6
+                Me.DialogResult = DialogResult.Yes
             End If
         End If
     End Sub

@@ -150,10 +150,10 @@ Public Class frmTestResults
 
     Private Sub ShowQuestion()
 
-        Dim CurQuestionTable As DataRow = CurQuestionRow()
+        Dim drwAnswer As DataRow = CurQuestionRow()
 
         Dim g As Graphics = Me.CreateGraphics
-        Dim strWidth As Integer
+        Dim intWidth As Integer
         Dim intRows As Integer
         ' 348 keeps the correct column, starting at x=20, clear of the student column at x=394 (20
         ' + 348 = 368).
@@ -173,7 +173,7 @@ Public Class frmTestResults
         ' The toggle button is shown again only for a scripture question.
         btnShowScripture.Hide()
 
-        Select Case CInt(CurQuestionTable("QuestionType"))
+        Select Case CInt(drwAnswer("QuestionType"))
 
             Case TestQuestion.TestQuestionType.FillInTheBlank, _
             TestQuestion.TestQuestionType.MultipleChoice, _
@@ -186,13 +186,13 @@ Public Class frmTestResults
                 Dim CorrectAnswer As New Label
                 With CorrectAnswer
 
-                    .Text = CurQuestionTable("CorrectAnswer").ToString
+                    .Text = drwAnswer("CorrectAnswer").ToString
                     .Location = New Point(20, 30)
 
                     ' Rows are the measured text width divided by 348 and rounded up. Text 800
                     ' pixels wide gives 3 rows.
-                    strWidth = g.MeasureString(.Text, Font).Width
-                    intRows = Math.Ceiling(strWidth / intControlWidth)
+                    intWidth = g.MeasureString(.Text, Font).Width
+                    intRows = Math.Ceiling(intWidth / intControlWidth)
                     .Size = New Size(intControlWidth, GetHeight(intRows))
                     .ForeColor = Color.DarkGreen
 
@@ -201,12 +201,12 @@ Public Class frmTestResults
                 Dim StudentAnswer As New Label
                 With StudentAnswer
 
-                    .Text = CurQuestionTable("StudentAnswer").ToString
+                    .Text = drwAnswer("StudentAnswer").ToString
                     .Location = New Point(394, 30)
-                    strWidth = g.MeasureString(.Text, Font).Width
-                    intRows = Math.Ceiling(strWidth / intControlWidth)
+                    intWidth = g.MeasureString(.Text, Font).Width
+                    intRows = Math.Ceiling(intWidth / intControlWidth)
                     .Size = New Size(intControlWidth, GetHeight(intRows))
-                    If CDbl(CurQuestionTable("PointsAvailable")) = CDbl(CurQuestionTable("PointsAwarded")) Then
+                    If CDbl(drwAnswer("PointsAvailable")) = CDbl(drwAnswer("PointsAwarded")) Then
                         .ForeColor = Color.DarkBlue
                     Else
                         .ForeColor = Color.Red
@@ -224,8 +224,8 @@ Public Class frmTestResults
 
                 SetupLabels()
 
-                Dim lviAnswer As New ListView
-                With lviAnswer
+                Dim lvwAnswer As New ListView
+                With lvwAnswer
 
                     .Location = New Point(20, 30)
                     .Size = New Size(350, 120)
@@ -237,8 +237,8 @@ Public Class frmTestResults
 
                 End With
 
-                Dim lviStudentAnswer As New ListView
-                With lviStudentAnswer
+                Dim lvwStudentAnswer As New ListView
+                With lvwStudentAnswer
 
                     .Location = New Point(394, 30)
                     .Size = New Size(350, 120)
@@ -250,19 +250,19 @@ Public Class frmTestResults
 
                 End With
 
-                Dim drwListItem As DataRowView
+                Dim drvListItem As DataRowView
                 dvwListItems.RowFilter = "AnswerID = '" & _
                 CurQuestionRow()("AnswerID").ToString & "'"
 
-                For Each drwListItem In dvwListItems
-                    lviAnswer.Items.Add(drwListItem("ListItem").ToString)
+                For Each drvListItem In dvwListItems
+                    lvwAnswer.Items.Add(drvListItem("ListItem").ToString)
                 Next
 
-                Select Case CInt(CurQuestionTable("QuestionType"))
+                Select Case CInt(drwAnswer("QuestionType"))
 
                     Case TestQuestion.TestQuestionType.ListItems
-                        For Each drwListItem In dvwListItems
-                            lviStudentAnswer.Items.Add(drwListItem("StudentAnswer").ToString)
+                        For Each drvListItem In dvwListItems
+                            lvwStudentAnswer.Items.Add(drvListItem("StudentAnswer").ToString)
                         Next
 
                     Case TestQuestion.TestQuestionType.PutInOrder
@@ -270,23 +270,23 @@ Public Class frmTestResults
                         ' the student's order against the correct ListItemPosition order on the
                         ' left.
                         dvwListItems.Sort = "StudentPosition"
-                        For Each drwListItem In dvwListItems
-                            lviStudentAnswer.Items.Add(drwListItem("ListItem").ToString)
+                        For Each drvListItem In dvwListItems
+                            lvwStudentAnswer.Items.Add(drvListItem("ListItem").ToString)
                         Next
 
                 End Select
 
                 With pnlAnswers.Controls
-                    .Add(lviAnswer)
-                    .Add(lviStudentAnswer)
+                    .Add(lvwAnswer)
+                    .Add(lvwStudentAnswer)
                 End With
 
             Case TestQuestion.TestQuestionType.CheckOneOrMore
 
                 SetupLabels()
 
-                Dim lviAnswer As New ListView
-                With lviAnswer
+                Dim lvwAnswer As New ListView
+                With lvwAnswer
 
                     .Location = New Point(20, 30)
                     .Size = New Size(350, 120)
@@ -301,8 +301,8 @@ Public Class frmTestResults
                 End With
 
 
-                Dim lviStudentAnswer As New ListView
-                With lviStudentAnswer
+                Dim lvwStudentAnswer As New ListView
+                With lvwStudentAnswer
 
                     .Location = New Point(394, 30)
                     .Size = New Size(350, 120)
@@ -316,28 +316,28 @@ Public Class frmTestResults
 
                 End With
 
-                Dim drwListItem As DataRowView
+                Dim drvListItem As DataRowView
                 Dim lviItem As ListViewItem
                 dvwListItems.RowFilter = "AnswerID = '" & _
                 CurQuestionRow()("AnswerID").ToString & "'"
 
-                For Each drwListItem In dvwListItems
+                For Each drvListItem In dvwListItems
                     ' A ListViewItem can belong to only one ListView, so each side gets its own
                     ' item. The item text stays empty for the check column and the answer goes in
                     ' the second column.
                     lviItem = New ListViewItem
-                    lviItem.SubItems.Add(drwListItem("ListItem").ToString)
-                    If CBool(drwListItem("CorrectChecked")) Then lviItem.Checked = True
-                    lviAnswer.Items.Add((lviItem))
+                    lviItem.SubItems.Add(drvListItem("ListItem").ToString)
+                    If CBool(drvListItem("CorrectChecked")) Then lviItem.Checked = True
+                    lvwAnswer.Items.Add(lviItem)
                     lviItem = New ListViewItem
-                    lviItem.SubItems.Add(drwListItem("ListItem").ToString)
-                    If CBool(drwListItem("StudentChecked")) Then lviItem.Checked = True
-                    lviStudentAnswer.Items.Add((lviItem))
+                    lviItem.SubItems.Add(drvListItem("ListItem").ToString)
+                    If CBool(drvListItem("StudentChecked")) Then lviItem.Checked = True
+                    lvwStudentAnswer.Items.Add(lviItem)
                 Next
 
                 With pnlAnswers.Controls
-                    .Add(lviAnswer)
-                    .Add(lviStudentAnswer)
+                    .Add(lvwAnswer)
+                    .Add(lvwStudentAnswer)
                 End With
 
             Case TestQuestion.TestQuestionType.Scripture
@@ -348,12 +348,11 @@ Public Class frmTestResults
                 ' GetTextBox(i).
                 ScriptureBoxes.Clear()
 
-                Dim objScripture As ScriptureQuestion = CurScripture
                 Dim i As Integer
 
-                For i = 0 To objScripture.GetNumLabels - 1
+                For i = 0 To CurScripture.GetNumLabels - 1
                     Dim CurLabel As ScriptureQuestion.ScriptureControl = _
-                    objScripture.GetLabel(i)
+                    CurScripture.GetLabel(i)
 
                     Dim lblScripture As New Label
                     With lblScripture
@@ -368,10 +367,10 @@ Public Class frmTestResults
                     End With
                 Next
 
-                For i = 0 To objScripture.GetNumTextBoxes - 1
+                For i = 0 To CurScripture.GetNumTextBoxes - 1
 
                     Dim CurTextBox As ScriptureQuestion.ScriptureControl = _
-                    objScripture.GetTextBox(i)
+                    CurScripture.GetTextBox(i)
 
                     Dim txtScripture As New TextBox
                     With txtScripture
@@ -425,23 +424,21 @@ Public Class frmTestResults
     ''' </summary>
     Private Sub SetupLabels()
 
-        Dim CorrectLabel As New Label
-        Dim lblCorrect As Label = CorrectLabel
+        Dim lblCorrect As New Label
         lblCorrect.Text = "Correct Answer"
         lblCorrect.Location = New Point(10, 6)
         lblCorrect.Size = New Size(134, 23)
         lblCorrect.TextAlign = ContentAlignment.MiddleLeft
 
-        Dim StudentLabel As New Label
-        Dim lblStudent As Label = StudentLabel
+        Dim lblStudent As New Label
         lblStudent.Text = "Student's Answer"
         lblStudent.Location = New Point(384, 6)
         lblStudent.Size = New Size(134, 23)
         lblStudent.TextAlign = ContentAlignment.MiddleLeft
 
         With pnlAnswers.Controls
-            .Add(CorrectLabel)
-            .Add(StudentLabel)
+            .Add(lblCorrect)
+            .Add(lblStudent)
         End With
 
     End Sub
