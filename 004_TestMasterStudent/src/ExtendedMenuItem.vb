@@ -120,7 +120,7 @@ Public Class ExtendedMenuItem
     Public Sub New(ByVal caption As String, ByVal image As Image)
         MyBase.New()
         m_Image = image
-        text = caption
+        Text = caption
     End Sub
 
 #Region "Imagelist Properties"

@@ -89,8 +89,7 @@ Public Class frmTakeTest
                     ' With no selection the earlier answer is kept.
                     If Me.lstChoose.SelectedIndex <> -1 Then .SetStudentAnswer(lstChoose.SelectedItem.ToString())
                 Case TestQuestion.TestQuestionType.ListItems
-                    Dim localCurQuestion As ListQuestion = CType(CurQuestion, ListQuestion)
-                    Dim ListItems As SortedList = localCurQuestion.GetListItems
+                    Dim ListItems As SortedList = CType(CurQuestion, ListQuestion).GetListItems
                     Dim i As Integer
                     ' Text box i maps to list item key i. This relies on LoadListItems adding only
                     ' these boxes, in key order.
@@ -102,12 +101,12 @@ Public Class frmTakeTest
                 Case TestQuestion.TestQuestionType.PutInOrder
                 Case TestQuestion.TestQuestionType.CheckOneOrMore
                     Dim HasItemChecked As Boolean = False
-                    Dim i As ListViewItem
-                    For Each i In lvwCheckItems.Items
+                    Dim lvi As ListViewItem
+                    For Each lvi In lvwCheckItems.Items
                         ' ListView item index i matches list item key i, because
                         ' LoadCheckOneOrMore adds the items in key order.
-                        CType(CType(CurQuestion, ListQuestion).GetListItems(i.Index), CheckOneOrMoreItem).SetStudentChecked(i.Checked)
-                        If i.Checked Then HasItemChecked = True
+                        CType(CType(CurQuestion, ListQuestion).GetListItems(lvi.Index), CheckOneOrMoreItem).SetStudentChecked(lvi.Checked)
+                        If lvi.Checked Then HasItemChecked = True
                     Next
                     ' The answered flag is set here because a check state has no answer text to
                     ' judge from. Unchecking everything turns the question back to unanswered.
@@ -263,7 +262,6 @@ Public Class frmTakeTest
             For Each ListsRow As DataRow In .GetChildRows(Tests_Lists)
                 Dim NewQuestion As ListQuestion, QuestionType As TestQuestion.TestQuestionType = CType(ListsRow("QuestionType"), TestQuestion.TestQuestionType)
                 NewQuestion = New ListQuestion(ListsRow, QuestionType)
-                Dim localQuestion As ListQuestion = NewQuestion
                 Dim LIView As New DataView(tblQuestionListItems)
                 With LIView
                     ' CurrentRows leaves out deleted rows, and sorting by ListItemPosition adds
@@ -272,26 +270,26 @@ Public Class frmTakeTest
                     .Sort = "ListItemPosition"
 
                     'creates and gets only the rows for that question
-                    .RowFilter = "QuestionID = '" & localQuestion.GetQuestionID().ToString() & "'"
+                    .RowFilter = "QuestionID = '" & NewQuestion.GetQuestionID().ToString() & "'"
 
                     Dim ListItemCount As Integer
                     For ListItemCount = 0 To .Count - 1
                         Dim ListItemRow As DataRow = .Item(ListItemCount).Row
                         Select Case QuestionType
                             Case TestQuestion.TestQuestionType.ListItems
-                                localQuestion.AddItem(New ListItem(localQuestion, ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer)))
+                                NewQuestion.AddItem(New ListItem(NewQuestion, ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer)))
                             Case TestQuestion.TestQuestionType.PutInOrder
-                                localQuestion.AddItem(New PutInOrderItem(localQuestion, CType(ListItemRow("ListItemID"), Integer), ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer)))
+                                NewQuestion.AddItem(New PutInOrderItem(NewQuestion, CType(ListItemRow("ListItemID"), Integer), ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer)))
                             Case TestQuestion.TestQuestionType.CheckOneOrMore
-                                localQuestion.AddItem(New CheckOneOrMoreItem(localQuestion, ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer), CType(ListItemRow("Checked"), Boolean)))
+                                NewQuestion.AddItem(New CheckOneOrMoreItem(NewQuestion, ListItemRow("ListItem").ToString, CType(ListItemRow("ListItemPosition"), Integer), CType(ListItemRow("Checked"), Boolean)))
                         End Select
                     Next
-                    If localQuestion.GetQuestionType = TestQuestion.TestQuestionType.PutInOrder Then
+                    If NewQuestion.GetQuestionType = TestQuestion.TestQuestionType.PutInOrder Then
                         ' A put-in-order question starts with student positions taken from
                         ' RandomCycle over 0 to n - 1, so the first view is shuffled.
-                        Dim NewRandom As New TorleDor.RandomCycle(0, localQuestion.NumListItems - 1)
-                        For ListItemCount = 0 To localQuestion.NumListItems - 1
-                            CType(localQuestion.GetListItems(ListItemCount), PutInOrderItem).SetStudentPosition(NewRandom.GetNext)
+                        Dim NewRandom As New TorleDor.RandomCycle(0, NewQuestion.NumListItems - 1)
+                        For ListItemCount = 0 To NewQuestion.NumListItems - 1
+                            CType(NewQuestion.GetListItems(ListItemCount), PutInOrderItem).SetStudentPosition(NewRandom.GetNext)
                         Next
                     End If
                 End With
@@ -502,7 +500,7 @@ Public Class frmTakeTest
                         .Height = 292
                 End Select
 
-                .SelectedItem = CType(CurQuestion, TestQuestion).GetStudentAnswer()
+                .SelectedItem = CurQuestion.GetStudentAnswer()
             End With
         End With
 
@@ -538,7 +536,7 @@ Public Class frmTakeTest
         For i = 0 To TextBoxes.GetUpperBound(0)
             TextBoxes(i) = New TextBox()
             With TextBoxes(i)
-                .Size = New Size(New Point(MaxTextBoxWidth, 32))
+                .Size = New Size(MaxTextBoxWidth, 32)
                 ' Boxes are 32 high and placed 38 apart, leaving a 6-pixel gap.
                 .Location = New Point(0, i * 38)
                 .AutoSize = False
@@ -614,22 +612,22 @@ Public Class frmTakeTest
                 pnlBlanks.Controls.Add(ScriptureText)
             Next
             For i = 0 To .GetNumTextBoxes - 1
-                Dim ScriptureLabel As ScriptureQuestion.ScriptureControl = .GetTextBox(i)
+                Dim CurBox As ScriptureQuestion.ScriptureControl = .GetTextBox(i)
                 Dim ScriptureTextBox As New System.Windows.Forms.TextBox
-                ScriptureTextBox.Tag = ScriptureLabel.Text
-                ScriptureTextBox.Location = ScriptureLabel.Location
-                ScriptureTextBox.Size = ScriptureLabel.Size
-                ScriptureTextBox.TextAlign = ScriptureLabel.TextAlignment
+                ScriptureTextBox.Tag = CurBox.Text
+                ScriptureTextBox.Location = CurBox.Location
+                ScriptureTextBox.Size = CurBox.Size
+                ScriptureTextBox.TextAlign = CurBox.TextAlignment
                 ' TabIndex is the box's index in the question. SaveQuestion uses it to find the
                 ' matching answer and SelectScriptureBox uses it to move focus.
                 ScriptureTextBox.TabIndex = i
                 ScriptureTextBox.AutoSize = False
                 ScriptureTextBox.Font = New System.Drawing.Font("Garamond", 20.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
-                ScriptureTextBox.Text = ScriptureLabel.StudentAnswer
+                ScriptureTextBox.Text = CurBox.StudentAnswer
                 ScriptureTextBox.ForeColor = clrAnswerText
                 ' A box exactly 202 pixels high is made multiline, and every other box stays
                 ' single line.
-                If ScriptureLabel.Size.Height = 202 Then ScriptureTextBox.Multiline = True
+                If CurBox.Size.Height = 202 Then ScriptureTextBox.Multiline = True
                 If .IsSingleLetter Then ScriptureTextBox.MaxLength = 1
                 pnlBlanks.Controls.Add(ScriptureTextBox)
                 ' Boxes are added after the labels and brought to the front so they sit above any
@@ -638,10 +636,9 @@ Public Class frmTakeTest
                 If .IsSingleLetter Then
                     AddHandler ScriptureTextBox.KeyPress, AddressOf ScriptureKeyPressSingle
                 Else
-                    Dim MultipleWordString As String = ScriptureLabel.Text
                     ' The space key jumps to the next box only when the expected answer is a
                     ' single word, so answers that contain spaces can still be typed.
-                    If MultipleWordString.IndexOf(" "c) = -1 Then ' There is only one word in the string
+                    If CurBox.Text.IndexOf(" "c) = -1 Then ' There is only one word in the string
                         AddHandler ScriptureTextBox.KeyPress, AddressOf ScriptureKeyPressMultiple
                     End If
                 End If
@@ -798,17 +795,16 @@ Public Class frmTakeTest
                                     Dim LI As CheckOneOrMoreItem
                                     CorrectCount = 0
                                     For Each LI In CType(Q, ListQuestion).GetListItems.Values
-                                        Dim NewItem As CheckOneOrMoreItem = LI
                                         Dim NewListItemRow As DataRow = tblAnswerListItems.NewRow
                                         NewListItemRow.SetParentRow(NewAnswerRow)
                                         NewListItemRow("ListItem") = LI.GetListItem
                                         NewListItemRow("ListItemPosition") = LI.GetListPosition
-                                        NewListItemRow("CorrectChecked") = NewItem.IsCorrectChecked
-                                        NewListItemRow("StudentChecked") = NewItem.IsStudentChecked
+                                        NewListItemRow("CorrectChecked") = LI.IsCorrectChecked
+                                        NewListItemRow("StudentChecked") = LI.IsStudentChecked
                                         ' An item scores when the student's check matches the key,
                                         ' so leaving an item unchecked that should stay unchecked
                                         ' also earns credit.
-                                        If NewItem.IsCorrectChecked = NewItem.IsStudentChecked Then CorrectCount = CorrectCount + 1
+                                        If LI.IsCorrectChecked = LI.IsStudentChecked Then CorrectCount = CorrectCount + 1
                                         Q.SetPointsAwarded(CorrectCount / CType(Q, ListQuestion).GetListItems.Count * Q.GetPointsAvailable)
                                         tblAnswerListItems.Rows.Add(NewListItemRow)
                                     Next
@@ -913,15 +909,15 @@ Public Class frmTakeTest
 
     'sets progess bar value
     Private Sub SetProgress()
-        Dim NumAnswerdQuestions As Integer
+        Dim NumAnsweredQuestions As Integer
         Dim TotalNumQuestions As Integer = Questions.Count
         Dim CurQuestion As TestQuestion
         For Each CurQuestion In Questions.Values
-            If CurQuestion.IsAnswered Then NumAnswerdQuestions = NumAnswerdQuestions + 1
+            If CurQuestion.IsAnswered Then NumAnsweredQuestions = NumAnsweredQuestions + 1
         Next
         ' The percentage is rounded to a whole number. For example, 7 of 9 answered is 77.8, shown
         ' as 78.
-        pbarProgress.ProgressValue = CType(NumAnswerdQuestions / TotalNumQuestions * 100, Integer)
+        pbarProgress.ProgressValue = CType(NumAnsweredQuestions / TotalNumQuestions * 100, Integer)
     End Sub
 
     Private Sub rdoChoice_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoChoice1.CheckedChanged, rdoChoice2.CheckedChanged, rdoChoice3.CheckedChanged, rdoChoice4.CheckedChanged
@@ -942,7 +938,7 @@ Public Class frmTakeTest
                 Dim OldPosition As Integer = .Index
                 'get the selected Items
                 Dim CurQuestion As ListQuestion = CType(Questions(CurQuestionNumber), ListQuestion)
-                Dim CurentItem As PutInOrderItem
+                Dim CurrentItem As PutInOrderItem
                 Dim SwitchItem As PutInOrderItem
                 Dim CheckItem As PutInOrderItem
                 Dim i As Integer
@@ -950,13 +946,13 @@ Public Class frmTakeTest
                     CheckItem = CType(CurQuestion.GetListItems(i), PutInOrderItem)
                     If CheckItem.GetID = CType(.Text, Integer) Then
                         'change the position of this object
-                        CurentItem = CheckItem
+                        CurrentItem = CheckItem
                     ElseIf CheckItem.GetID = CType(itmListItems.Text, Integer) Then
                         SwitchItem = CheckItem
                     End If
                 Next
                 'change position 1
-                CurentItem.SetStudentPosition(itmListItems.Index)
+                CurrentItem.SetStudentPosition(itmListItems.Index)
                 'change position 2
                 SwitchItem.SetStudentPosition(.Index)
                 'reload
@@ -980,7 +976,7 @@ Public Class frmTakeTest
                 Dim OldPosition As Integer = .Index
                 'get the selected Items
                 Dim CurQuestion As ListQuestion = CType(Questions(CurQuestionNumber), ListQuestion)
-                Dim CurentItem As PutInOrderItem
+                Dim CurrentItem As PutInOrderItem
                 Dim SwitchItem As PutInOrderItem
                 Dim CheckItem As PutInOrderItem
                 Dim i As Integer
@@ -988,13 +984,13 @@ Public Class frmTakeTest
                     CheckItem = CType(CurQuestion.GetListItems(i), PutInOrderItem)
                     If CheckItem.GetID = CType(.Text, Integer) Then
                         'change the position of this object
-                        CurentItem = CheckItem
+                        CurrentItem = CheckItem
                     ElseIf CheckItem.GetID = CType(itmListItems.Text, Integer) Then
                         SwitchItem = CheckItem
                     End If
                 Next
                 'change position 1
-                CurentItem.SetStudentPosition(itmListItems.Index)
+                CurrentItem.SetStudentPosition(itmListItems.Index)
                 'change position 2
                 SwitchItem.SetStudentPosition(.Index)
                 'reload
