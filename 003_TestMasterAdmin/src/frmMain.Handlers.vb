@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Data.OleDb
-Imports QuestionObjects.AllQuestionObjects
+Imports QuizQuestion
 Imports RegistrationWizard.RegistrationObject
 Imports ZentaDorReports.StudentObject
 
